@@ -1,0 +1,56 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Guna2Elipse1 As Guna.UI2.WinForms.Guna2Elipse
+    Friend WithEvents Guna2Panel1 As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents btnStart As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnExit As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnKonfiguracja As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnMinimiseToTray As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Guna2ImageButton1 As Guna.UI2.WinForms.Guna2ImageButton
+    Friend WithEvents Panel_drugi As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents Ustawienia1 As Ustawienia
+    Friend WithEvents EmailUstawienia1 As EmailUstawienia
+    Friend WithEvents Guna2Panel2 As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents Panel_down As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents Guna2Separator1 As Guna.UI2.WinForms.Guna2Separator
+    Friend WithEvents NotifyIcon1 As NotifyIcon
+    Friend WithEvents Panel_fill As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents Label1 As Label
+    Friend WithEvents lblInfoConfig As Label
+    Friend WithEvents btnWizardDatabase As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents SystemDatabaseCreate1 As SystemDatabaseCreate
+    Friend WithEvents StmpServer1 As SMTPServer
+    Friend WithEvents CheckSystemControl1 As CheckSystemControl
+    Friend WithEvents CheckPlatnikDatabase1 As CheckPlatnikDatabase
+    Friend WithEvents btnWizardSMTP As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnWizardKontrahent As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents EmailZUSTemplate1 As EmailZUSTemplate
+    Friend WithEvents EmailPODATKITemplate1 As emailPODATKITemplate
+    Friend WithEvents btnBell As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Guna2HtmlToolTip1 As Guna.UI2.WinForms.Guna2HtmlToolTip
+    Friend WithEvents AccountingDatabases1 As AccountingDatabases
+    Friend WithEvents Guna2ControlBox3 As Guna.UI2.WinForms.Guna2ControlBox
+    Friend WithEvents DbOptima1 As DBOptima
+    Friend WithEvents btnWizardPlatnik As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Kontrahenci1 As KONTRAHENCI
+    Friend WithEvents Guna2ControlBox2 As Guna.UI2.WinForms.Guna2ControlBox
+    Friend WithEvents Guna2ControlBox1 As Guna.UI2.WinForms.Guna2ControlBox
+    Friend WithEvents btnHistoria As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents MainMessagesSentList1 As MainMessagesSentList
+    Friend WithEvents bgwFindNewDeklaracje As ComponentModel.BackgroundWorker
+    Friend WithEvents SmsSettings1 As SMSSettings
+    Friend WithEvents lblBell As Label
+    Friend WithEvents lblVer As Label
+    Friend WithEvents Licencjonowanie1 As Licencjonowanie
+    Friend WithEvents btnUpdate As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Buchalter1 As Buchalter
+    Friend WithEvents Deklaracje21 As deklaracje2
+    Friend WithEvents btnStatus As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Raks1 As RAKS
+    Friend WithEvents btnLicenseOffLimit As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnKSEF_Wiz As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Ksef1 As KSEF
+    Friend WithEvents KSeF_Wizualizacja1 As KSeF_Wizualizacja
+    Friend WithEvents btnKSeF_download As Guna.UI2.WinForms.Guna2Button
+End Class

@@ -26,7 +26,7 @@ Partial Public Class Form1
     ''' An error from TLLInitialCheck is only shown in a message box, so initial_check still runs
     ''' afterwards.
     ''' </summary>
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Guna2HtmlToolTip1.SetToolTip(btnBell, "Uruchom wysyłanie powiadomień")
         Guna2HtmlToolTip1.SetToolTip(btnStart, "Pokaż deklaracje")
         Guna2HtmlToolTip1.SetToolTip(btnKonfiguracja, "Pokaż menu konfiguracji programu")

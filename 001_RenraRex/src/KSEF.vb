@@ -93,10 +93,10 @@ Public Class KSEF
 
         uxTimeFromField.Format = DateTimePickerFormat.Time
         uxTimeFromField.ShowUpDown = True
-        uxTimeFromField.Value = New Date(Year(Now), Month(Now), Day(Now), 0, 0, 0)
+        uxTimeFromField.Value = New Date(Year(Now), Month(Now), DateAndTime.Day(Now), 0, 0, 0)
         uxTimeToField.Format = DateTimePickerFormat.Time
         uxTimeToField.ShowUpDown = True
-        uxTimeToField.Value = New Date(Year(Now), Month(Now), Day(Now), 23, 59, 59)
+        uxTimeToField.Value = New Date(Year(Now), Month(Now), DateAndTime.Day(Now), 23, 59, 59)
         ' Day 1 of the current month minus one day gives the last day of the previous month.
         uxDateToField.Value = New Date(Year(Now), Month(Now), 1, 23, 59, 59).AddDays(-1)
     End Sub
@@ -168,10 +168,10 @@ Public Class KSEF
             Dim dateAddNew As String = deserializatedFaktura.Value.Naglowek.DataWytworzeniaFa.ToLocalTime()
             ' The time part is characters 11 to 19 of the string form, so this relies on the
             ' culture writing a 10-character date first.
-            Dim dateAdd As String = Year(dateAddNew) & "-" & Format(Month(dateAddNew), "00") & "-" & Format(Day(dateAddNew), "00") & Mid(dateAddNew, 11, 9)
+            Dim dateAdd As String = Year(dateAddNew) & "-" & Format(Month(dateAddNew), "00") & "-" & Format(DateAndTime.Day(dateAddNew), "00") & Mid(dateAddNew, 11, 9)
             Dim dateDelivery As String
             If deserializatedFaktura.Value.Fa.P_6Specified Then
-                dateDelivery = Year(deserializatedFaktura.Value.Fa.P_6) & "-" & Format(Month(deserializatedFaktura.Value.Fa.P_6), "00") & "-" & Format(Day(deserializatedFaktura.Value.Fa.P_6), "00")
+                dateDelivery = Year(deserializatedFaktura.Value.Fa.P_6) & "-" & Format(Month(deserializatedFaktura.Value.Fa.P_6), "00") & "-" & Format(DateAndTime.Day(deserializatedFaktura.Value.Fa.P_6), "00")
             Else
                 dateDelivery = ""
             End If
@@ -179,7 +179,7 @@ Public Class KSEF
             ' Only the first payment term is stored.
             If deserializatedFaktura.Value.Fa.Platnosc?.TerminPlatnosci IsNot Nothing Then
                 For Each termin In deserializatedFaktura.Value.Fa.Platnosc.TerminPlatnosci
-                    dueDate = Year(termin.Termin) & "-" & Format(Month(termin.Termin), "00") & "-" & Format(Day(termin.Termin), "00")
+                    dueDate = Year(termin.Termin) & "-" & Format(Month(termin.Termin), "00") & "-" & Format(DateAndTime.Day(termin.Termin), "00")
                     Exit For
                 Next
             Else
@@ -201,7 +201,7 @@ Public Class KSEF
             Dim paymentDate As String
             Dim paid As Integer
             If deserializatedFaktura.Value.Fa.Platnosc?.DataZaplaty IsNot Nothing Then
-                paymentDate = Year(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty) & "-" & Format(Month(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty), "00") & "-" & Format(Day(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty), "00")
+                paymentDate = Year(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty) & "-" & Format(Month(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty), "00") & "-" & Format(DateAndTime.Day(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty), "00")
                 ' A set payment date stores the word "zapłacono" with paid = 1 instead of the
                 ' date. Without DataZaplaty, paymentDate stays Nothing and paid stays 0.
                 If deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty.ToString <> "0001-01-01 00:00:00" Then

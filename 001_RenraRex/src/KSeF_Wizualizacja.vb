@@ -31,11 +31,11 @@ Public Class KSeF_Wizualizacja
 
     Dim _isInitilized As Boolean
 
-    Dim _invoiceDataList As List(Of Ksef.Invoices.Transformers.JpkVat.Models.KsefInvoiceData) = New List(Of Ksef.Invoices.Transformers.JpkVat.Models.KsefInvoiceData)
+    Dim _invoiceDataList As List(Of Global.Ksef.Invoices.Transformers.JpkVat.Models.KsefInvoiceData) = New List(Of Global.Ksef.Invoices.Transformers.JpkVat.Models.KsefInvoiceData)
 
 
     Dim _jpkXml As String
-    Dim _jpk As Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2.JPK
+    Dim _jpk As Global.Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2.JPK
 
 
 
@@ -192,6 +192,10 @@ Public Class KSeF_Wizualizacja
 
     End Sub
 
+    Private Sub chkDRA_Click(sender As Object, e As EventArgs) Handles chkDRA.Click, Guna2CustomCheckBox1.Click
+        change_filter()
+    End Sub
+
 
     Private Sub btnFiltruj_Click(sender As Object, e As EventArgs) Handles btnFiltruj.Click
 
@@ -294,7 +298,7 @@ Public Class KSeF_Wizualizacja
 
     Private Sub RecreateJpkVat()
         ' The month and year of the report come only from the start date of the period.
-        Dim result = Ksef.Invoices.Transformers.JpkVat.XmlToJpk.Fa2ToJpkV7M2(New Ksef.Invoices.Transformers.JpkVat.Models.XmlToJpkRequest("1234563218", Month(uxDateFromField.Value), Year(uxDateFromField.Value), _invoiceDataList))
+        Dim result = Global.Ksef.Invoices.Transformers.JpkVat.XmlToJpk.Fa2ToJpkV7M2(New Global.Ksef.Invoices.Transformers.JpkVat.Models.XmlToJpkRequest("1234563218", Month(uxDateFromField.Value), Year(uxDateFromField.Value), _invoiceDataList))
 
         ' Clearing happens before the error check, so on failure both _jpk and _jpkXml stay
         ' Nothing.
@@ -321,7 +325,7 @@ Public Class KSeF_Wizualizacja
     End Sub
 
     Private Sub UpdateTaxOfficeInJpk()
-        Dim result As Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2.DefinicjeTypy.TKodUS
+        Dim result As Global.Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2.DefinicjeTypy.TKodUS
         ' KodUrzedu is set only when a JPK exists and the office name parses as a TKodUS member.
         If _jpk IsNot Nothing AndAlso [Enum].TryParse("URZĄD SKARBOWY W SOCHACZEWIE", result) Then
             _jpk.Naglowek.KodUrzedu = 1428
@@ -335,7 +339,7 @@ Public Class KSeF_Wizualizacja
 
     Private Sub PrepareJPK()
         ' Wyciągamy stringa z JPK, aby go zapisać do pliku.
-        Dim resultString = Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2.JpkExtensions.SerializeToXml(_jpk, True)
+        Dim resultString = Global.Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2.JpkExtensions.SerializeToXml(_jpk, True)
         ' W przypadku błędu wyświetlamy komunikat i nic więcej nie robimy.
         If resultString.IsError Then
             MsgBox(resultString.ErrorMessage, MsgBoxStyle.Critical, "Błąd")
@@ -420,7 +424,7 @@ Public Class KSeF_Wizualizacja
             Dim xml As String = dgvListaFaktur.CurrentRow.Cells(14).Value
             Dim nrKSeF = dgvListaFaktur.CurrentRow.Cells(4).Value
 
-            Dim html As String = Ksef.Invoices.XmlTransformers.XmlToHtmlTransformer.Transform(xml, nrKSeF, dgvListaFaktur.CurrentRow.Cells(20).Value)
+            Dim html As String = Global.Ksef.Invoices.XmlTransformers.XmlToHtmlTransformer.Transform(xml, nrKSeF, dgvListaFaktur.CurrentRow.Cells(20).Value)
 
             ' CoreWebView2 is not available until this await completes, so NavigateToString must
             ' come after it.

@@ -5,7 +5,7 @@ Imports TreeksLicensingLibrary2.EasyIntegration
 ''' message" line.
 ''' </summary>
 Public Class TextBoxLogger
-    Implements Microsoft.Extensions.Logging.ILogger(Of Ksef.Invoices.Services.Downloader.IKsefInvoicesDownloader)
+    Implements Microsoft.Extensions.Logging.ILogger(Of Global.Ksef.Invoices.Services.Downloader.IKsefInvoicesDownloader)
 
     Private _textBoxControl As System.Windows.Forms.TextBox
 

@@ -81,6 +81,18 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property BazaGlownaConnectionString() As String
+            Get
+                Return CType(Me("BazaGlownaConnectionString"),String)
+            End Get
+            Set
+                Me("BazaGlownaConnectionString") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Normal")>  _
         Public Property WindowState() As Global.System.Windows.Forms.FormWindowState
             Get

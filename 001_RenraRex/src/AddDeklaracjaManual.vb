@@ -115,7 +115,7 @@ Public Class AddDeklaracjaManual
         parametry.Add(cmbMc.Text + cmbRok.Text)
         parametry.Add(txtFirma.SelectedItem.value.ToString)
         parametry.Add(cmbMc.Text + cmbRok.Text)
-        parametry.Add(CStr(termin))
+        parametry.Add(Format(termin, "yyyy-MM-dd"))
         parametry.Add(txtNrRachunku.Text)
         parametry.Add(kwota.Replace(",", "."))
     End Sub

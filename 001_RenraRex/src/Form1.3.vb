@@ -250,7 +250,7 @@ Partial Public Class Form1
                             TerminZ = Now.Year.ToString & "-" & Microsoft.VisualBasic.Right("0" & Now.Month.ToString, 2) & "-20"
                         End If
 
-                        If ds(3).ToString = "" Then kwota = 0
+                        If ds(3).ToString = "" Then kwota = 0 Else kwota = ds(3)
 
                         Dim sql3 As String
                         ' This skips declarations already copied, so rerunning the import does not

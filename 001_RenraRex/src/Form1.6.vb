@@ -6,7 +6,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    Public Async Sub send_SMS_deklaracja()
+    Public Async Function send_SMS_deklaracja() As Task
 
         Dim sms_text = ""
 
@@ -62,7 +62,7 @@ Partial Public Class Form1
                 ' logged first.
                 If bgwFindNewDeklaracje.CancellationPending Then
                     bgwFindNewDeklaracje.ReportProgress(100)
-                    Exit Sub
+                    Exit Function
                 End If
 
                 ' Replace substitutes every occurrence of each placeholder in the template.
@@ -130,7 +130,7 @@ Partial Public Class Form1
         End If
         reader3.Close()
 
-    End Sub
+    End Function
 
 
 End Class

@@ -215,7 +215,7 @@ Partial Public Class Form1
                             End If
 
                             bgwFindNewDeklaracje.ReportProgress(40)
-                            send_SMS_deklaracja()
+                            send_SMS_deklaracja().Wait()
                             Threading.Thread.Sleep(1000)
                             If bgwFindNewDeklaracje.CancellationPending Then
                                 bgwFindNewDeklaracje.ReportProgress(100)

@@ -26,8 +26,45 @@ Partial Public Class ProgramTests
                   End Sub)
     End Sub
 
+    ' A command on the main database with positional values.
+    Friend Shared Function MainCommand(sql As String, values() As Object) As Object
+        Dim c = Ole("OleDbCommand", sql, Form1.conn)
+        For Each v In values
+            c.Parameters.AddWithValue("?", v)
+        Next
+        Return c
+    End Function
+
+    ' Runs one statement on the main database with positional values; returns the first cell.
+    Friend Shared Function MainSql(sql As String, ParamArray values() As Object) As Object
+        Return MainCommand(sql, values).ExecuteScalar()
+    End Function
+
+    ' The first cell of each row of a query.
+    Friend Shared Function MainRows(sql As String, ParamArray values() As Object) As String()
+        Dim r = MainCommand(sql, values).ExecuteReader(), rows As New List(Of String)
+        While r.Read()
+            rows.Add(r(0).ToString())
+        End While
+        r.Close()
+        Return rows.ToArray()
+    End Function
+
+    ''' <summary>
+    ''' For tests that need the main database: creates it through the wizard when it is missing and
+    ''' stores its connection, so the next Form1 opens it at start.
+    ''' </summary>
+    Friend Shared Sub UseMainDatabase()
+        If Form1.conn IsNot Nothing AndAlso Form1.conn.State = ConnectionState.Open Then Exit Sub
+        WithDatabaseWizard(Sub(f)
+                               f.SystemDatabaseCreate1.txtSerwer.Text = "localhost"
+                               Assert.Equal(0, ClickClosingMessages(f.SystemDatabaseCreate1.btnUtworz))
+                           End Sub)
+    End Sub
+
     <Fact>
     Public Sub SystemDatabaseCreate_CreatesDatabase_ThenInitialCheckFindsItsSettings()
+        Form1.conn?.Close()
         OnMaster("DROP DATABASE IF EXISTS GeniuszZUAPodatki")
         WithDatabaseWizard(Sub(f)
                       f.SystemDatabaseCreate1.txtSerwer.Text = "localhost"

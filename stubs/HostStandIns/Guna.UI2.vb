@@ -206,6 +206,12 @@ Namespace Guna.UI2.WinForms
         Inherits DataGridView
 
         Public Property ThemeStyle As New GridThemeStyle
+
+        ' Mono's Columns.Clear() drops the rows first and then leaves the old current cell, which
+        ' is gone: leaving a cell that no longer exists does nothing.
+        Protected Overrides Sub OnCellLeave(e As DataGridViewCellEventArgs)
+            If e.RowIndex < Rows.Count AndAlso e.ColumnIndex < Columns.Count Then MyBase.OnCellLeave(e)
+        End Sub
     End Class
 
     Public Class GridThemeStyle

@@ -1,6 +1,7 @@
 ' Stands in for System.Data.OleDb talking to SQL Server (Provider=SQLOLEDB), which Mono has only as
 ' NotImplemented: the members the program calls, handed on to System.Data.Odbc and the PostgreSQL
-' Unicode driver (stubs/setup installs both and starts the server). TSql.vb translates the T-SQL.
+' Unicode driver (stubs/setup installs both and starts the server). TSql.vb translates the T-SQL;
+' Dbase.vb reads the Jet dBASE IV folders.
 Imports System.Data.Common
 Imports System.Data.Odbc
 
@@ -29,9 +30,13 @@ Namespace Global.System.Data.OleDb
         Public Sub Open()
             Dim b As New DbConnectionStringBuilder() With {.ConnectionString = ConnectionString}
             Dim provider = Key(b, "Provider")
+            If provider.StartsWith("Microsoft.Jet", StringComparison.OrdinalIgnoreCase) AndAlso Key(b, "Extended Properties").StartsWith("dBASE", StringComparison.OrdinalIgnoreCase) Then
+                Dbase.Open(Odbc, Key(b, "Data Source"))
+                Return
+            End If
             If provider.StartsWith("Microsoft.Jet", StringComparison.OrdinalIgnoreCase) OrElse
                provider.StartsWith("Microsoft.ACE", StringComparison.OrdinalIgnoreCase) Then
-                Throw New NotSupportedException("The OLE DB provider " & provider & " (Jet/Access files) can't be opened here: this stand-in reaches SQL Server databases only.")
+                Throw New NotSupportedException("The OLE DB provider " & provider & " (Jet/Access files) can't be opened here: this stand-in reaches SQL Server databases and dBASE folders only.")
             End If
             Dim server = Key(b, "Data Source", "Server").Split(","c)
             Dim host = server(0).Split("\"c)(0).Trim()

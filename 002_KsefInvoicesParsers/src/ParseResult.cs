@@ -17,8 +17,6 @@ namespace Ksef.Invoices.Parsers
 
         public bool IsSuccess { get; }
 
-        public bool IsFailure => !IsSuccess;
-
         /// <summary>
         ///     Why parsing failed; an empty string on success.
         /// </summary>

@@ -45,7 +45,7 @@ namespace Ksef.Invoices.Parsers.Tests
             Assert.True(back.IsSuccess, back.ErrorMessage);
             Assert.Equal(TKodUS.Item1428, back.Value.Naglowek.KodUrzedu);
             Assert.Equal(xml.Value, back.Value.SerializeToXml(true).Value);
-            Assert.Null(back.Value.Ewidencja.SprzedazWiersz.Single().K_10Specified ? "K_10 written" : null);
+            Assert.False(back.Value.Ewidencja.SprzedazWiersz.Single().K_10Specified);
         }
 
         [Fact]

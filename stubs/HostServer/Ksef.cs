@@ -26,8 +26,8 @@ static class KsefStandIn
     static readonly XNamespace SvcTypes = "http://ksef.mf.gov.pl/schema/gtw/svc/types/2021/10/01/0001";
     static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
 
-    // Issued challenges (challenge -> NIP and its timestamp in ms) and open sessions (token -> NIP).
-    static readonly ConcurrentDictionary<string, (string Nip, long Ms)> Challenges = new();
+    // Issued challenges (challenge -> context type, NIP and its timestamp in ms) and open sessions (token -> NIP).
+    static readonly ConcurrentDictionary<string, (string Type, string Nip, long Ms)> Challenges = new();
     static readonly ConcurrentDictionary<string, string> Sessions = new();
 
     record Invoice(string Path, string KsefNumber, DateTime InvoicingDate, string? SellerNip, string? BuyerNip, object Header);
@@ -55,13 +55,14 @@ static class KsefStandIn
 
         api.MapPost("/online/Session/AuthorisationChallenge", async (HttpContext ctx) =>
         {
-            var nip = (string?)(await JsonNode.ParseAsync(ctx.Request.Body))?["contextIdentifier"]?["identifier"];
-            if (string.IsNullOrEmpty(nip))
+            var context = (await JsonNode.ParseAsync(ctx.Request.Body))?["contextIdentifier"];
+            var (type, nip) = ((string?)context?["type"], (string?)context?["identifier"]);
+            if (string.IsNullOrEmpty(type) || string.IsNullOrEmpty(nip))
                 return Error(ctx, 400, 21405, "Błąd walidacji danych wejściowych.");
 
             var now = DateTimeOffset.FromUnixTimeMilliseconds(DateTimeOffset.UtcNow.ToUnixTimeMilliseconds());
-            var challenge = $"{now:yyyyMMdd}-CR-{RandomNumberGenerator.GetHexString(10)}-{RandomNumberGenerator.GetHexString(10)}-{RandomNumberGenerator.GetHexString(2)}";
-            Challenges[challenge] = (nip, now.ToUnixTimeMilliseconds());
+            var challenge = Reference("CR");
+            Challenges[challenge] = (type, nip, now.ToUnixTimeMilliseconds());
             return Results.Json(new { timestamp = Stamp(now), challenge }, statusCode: 201);
         });
 
@@ -80,7 +81,7 @@ static class KsefStandIn
             var plain = Encoding.UTF8.GetString(key.Value.Decrypt(Convert.FromBase64String(token), RSAEncryptionPadding.Pkcs1)).Split('|');
             if (plain.Length != 2 || plain[1] != issued.Ms.ToString(Inv))
                 return Error(ctx, 400, 21111, "Nieprawidłowe wyzwanie autoryzacyjne.");
-            if (!FirmTokens(dir, nip).Contains(plain[0]))
+            if (!DataFile.Pairs(Path.Combine(dir, "tokens.txt")).Contains((nip, plain[0])))
                 return Error(ctx, 401, 21301, "Brak autoryzacji. Nieprawidłowy token.");
 
             var session = RandomNumberGenerator.GetHexString(64);
@@ -89,7 +90,7 @@ static class KsefStandIn
             {
                 timestamp = Stamp(DateTimeOffset.UtcNow),
                 referenceNumber = Reference("SE"),
-                sessionToken = new { token = session, context = new { contextIdentifier = new { type = "onip", identifier = nip } } }
+                sessionToken = new { token = session, context = new { contextIdentifier = new { type = issued.Type, identifier = nip } } }
             }, statusCode: 201);
         });
 
@@ -140,15 +141,6 @@ static class KsefStandIn
 
     static string? SessionNip(HttpContext ctx) =>
         Sessions.TryGetValue(ctx.Request.Headers["SessionToken"].ToString(), out var nip) ? nip : null;
-
-    static IEnumerable<string> FirmTokens(string dir, string nip)
-    {
-        var file = Path.Combine(dir, "tokens.txt");
-        return !File.Exists(file) ? [] : File.ReadLines(file)
-            .Select(line => line.Split((char[]?)null, StringSplitOptions.RemoveEmptyEntries))
-            .Where(parts => parts.Length == 2 && parts[0] == nip)
-            .Select(parts => parts[1]);
-    }
 
     static IEnumerable<Invoice> Invoices(string dir)
     {

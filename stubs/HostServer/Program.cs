@@ -19,3 +19,12 @@ VendorStandIn.Map(app, Path.Combine(data, "vendor"));
 _ = SmtpStandIn.Run(Path.Combine(data, "smtp"), app.Lifetime.ApplicationStopping);
 
 app.Run();
+
+// The stand-ins' "<key> <value>" files (tokens, accounts), read afresh on each call; a missing file has none.
+static class DataFile
+{
+    public static IEnumerable<(string, string)> Pairs(string file) => !File.Exists(file) ? [] : File.ReadLines(file)
+        .Select(line => line.Split((char[]?)null, StringSplitOptions.RemoveEmptyEntries))
+        .Where(parts => parts.Length == 2)
+        .Select(parts => (parts[0], parts[1]));
+}

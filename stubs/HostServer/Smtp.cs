@@ -41,7 +41,7 @@ static class SmtpStandIn
                 .AuthenticationRequired(true))
             .Build();
         var services = new SmtpServer.ComponentModel.ServiceProvider();
-        services.Add(new DelegatingUserAuthenticator((user, password) => Accounts(dir).Contains((user, password))));
+        services.Add(new DelegatingUserAuthenticator((user, password) => DataFile.Pairs(Path.Combine(dir, "accounts.txt")).Contains((user, password))));
         services.Add(new MailStore(Path.Combine(dir, "mail")));
         try
         {
@@ -51,15 +51,6 @@ static class SmtpStandIn
         {
             Console.WriteLine($"SMTP stand-in: stopped: {e}");
         }
-    }
-
-    static IEnumerable<(string, string)> Accounts(string dir)
-    {
-        var file = Path.Combine(dir, "accounts.txt");
-        return !File.Exists(file) ? [] : File.ReadLines(file)
-            .Select(line => line.Split((char[]?)null, StringSplitOptions.RemoveEmptyEntries))
-            .Where(parts => parts.Length == 2)
-            .Select(parts => (parts[0], parts[1]));
     }
 
     sealed class CertificateFile(string dir) : ICertificateFactory

@@ -86,9 +86,10 @@ namespace Ksef.Invoices.XmlTransformers
             if (!parsed.IsSuccess)
             {
                 // A well-formed Faktura of another schema (e.g. FA(1) or FA(3)) is a version problem.
-                if (RootName(xml)?.LocalName == "Faktura")
+                var root = RootName(xml);
+                if (root?.LocalName == "Faktura")
                 {
-                    throw new InvoiceVersionNotSupportedException($"Nieobsługiwana wersja faktury ({RootName(xml).NamespaceName}).");
+                    throw new InvoiceVersionNotSupportedException($"Nieobsługiwana wersja faktury ({root.NamespaceName}).");
                 }
 
                 throw new InvalidInvoiceXmlException(parsed.ErrorMessage);

@@ -21,9 +21,6 @@ namespace Ksef.Invoices.Services.KsefServices
         [JsonPropertyName("timestamp")]
         public required DateTime Timestamp { get; init; }
 
-        [JsonPropertyName("referenceNumber")]
-        public string? ReferenceNumber { get; init; }
-
         [JsonPropertyName("exceptionDetailList")]
         public required KsefExceptiondetail[] ExceptionDetailList { get; init; }
 

@@ -18,11 +18,6 @@ namespace Ksef.Invoices.Parsers.XsdModels.Fa2 {
     [Description("Faktura VAT")]
     public class Faktura {
         
-        /// <summary>
-        ///     XML namespace of the FA(2) schema.
-        /// </summary>
-        public const string Namespace = "http://crd.gov.pl/wzor/2023/06/29/12648/";
-        
         [XmlElement("Naglowek")]
         [Required()]
         [Description("Nagłówek")]
@@ -73,14 +68,8 @@ namespace Ksef.Invoices.Parsers.XsdModels.Fa2 {
     [XmlType("TNaglowekKodFormularza", Namespace="http://crd.gov.pl/wzor/2023/06/29/12648/", AnonymousType=true)]
     public class TNaglowekKodFormularza {
         
-        [XmlText()]
-        public string Value { get; set; }
-        
         [XmlAttribute("kodSystemowy")]
         public string KodSystemowy { get; set; }
-        
-        [XmlAttribute("wersjaSchemy")]
-        public string WersjaSchemy { get; set; }
     }
     
     [Serializable()]
@@ -166,10 +155,6 @@ namespace Ksef.Invoices.Parsers.XsdModels.Fa2 {
         [Description("Identyfikator podatkowy inny")]
         public string NrID { get; set; }
         
-        [XmlElement("BrakID")]
-        [Description("Podmiot nie posiada identyfikatora podatkowego (wartość 1)")]
-        public string BrakID { get; set; }
-        
         [XmlElement("Nazwa")]
         [MaxLength(512)]
         [Description("Imię i nazwisko lub nazwa")]
@@ -219,10 +204,6 @@ namespace Ksef.Invoices.Parsers.XsdModels.Fa2 {
         [Description("Data wystawienia")]
         public DateTime P_1 { get; set; }
         
-        [XmlElement("P_1M")]
-        [Description("Miejsce wystawienia faktury")]
-        public string P_1M { get; set; }
-        
         [XmlElement("P_2")]
         [Required()]
         [Description("Kolejny numer faktury")]
@@ -246,9 +227,6 @@ namespace Ksef.Invoices.Parsers.XsdModels.Fa2 {
         [Description("Kwota podatku od sumy z P_13_1")]
         public decimal P_14_1 { get; set; }
         
-        [XmlIgnore()]
-        public bool P_14_1Specified { get; set; }
-        
         [XmlElement("P_13_2")]
         [Description("Suma wartości sprzedaży netto ze stawką obniżoną pierwszą (8% albo 7%)")]
         public decimal P_13_2 { get; set; }
@@ -259,9 +237,6 @@ namespace Ksef.Invoices.Parsers.XsdModels.Fa2 {
         [XmlElement("P_14_2")]
         [Description("Kwota podatku od sumy z P_13_2")]
         public decimal P_14_2 { get; set; }
-        
-        [XmlIgnore()]
-        public bool P_14_2Specified { get; set; }
         
         [XmlElement("P_13_3")]
         [Description("Suma wartości sprzedaży netto ze stawką obniżoną drugą (5%)")]
@@ -274,9 +249,6 @@ namespace Ksef.Invoices.Parsers.XsdModels.Fa2 {
         [Description("Kwota podatku od sumy z P_13_3")]
         public decimal P_14_3 { get; set; }
         
-        [XmlIgnore()]
-        public bool P_14_3Specified { get; set; }
-        
         [XmlElement("P_13_4")]
         [Description("Suma wartości sprzedaży netto ze stawką obniżoną trzecią (ryczałt dla taksówek)")]
         public decimal P_13_4 { get; set; }
@@ -288,9 +260,6 @@ namespace Ksef.Invoices.Parsers.XsdModels.Fa2 {
         [Description("Kwota podatku od sumy z P_13_4")]
         public decimal P_14_4 { get; set; }
         
-        [XmlIgnore()]
-        public bool P_14_4Specified { get; set; }
-        
         [XmlElement("P_13_5")]
         [Description("Suma wartości sprzedaży netto w procedurze szczególnej (OSS)")]
         public decimal P_13_5 { get; set; }
@@ -301,9 +270,6 @@ namespace Ksef.Invoices.Parsers.XsdModels.Fa2 {
         [XmlElement("P_14_5")]
         [Description("Kwota podatku od sumy z P_13_5")]
         public decimal P_14_5 { get; set; }
-        
-        [XmlIgnore()]
-        public bool P_14_5Specified { get; set; }
         
         [XmlElement("P_13_6_1")]
         [Description("Sprzedaż ze stawką 0% z wyłączeniem WDT i eksportu")]

@@ -316,9 +316,6 @@ namespace Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2 {
         [Required()]
         public int LpZakupu { get; set; }
         
-        [XmlElement("KodKrajuNadaniaTIN")]
-        public string KodKrajuNadaniaTIN { get; set; }
-        
         [XmlElement("NrDostawcy")]
         [Required()]
         public string NrDostawcy { get; set; }

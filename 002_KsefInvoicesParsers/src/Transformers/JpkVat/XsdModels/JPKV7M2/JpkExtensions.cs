@@ -1,5 +1,4 @@
 using System;
-using System.Text;
 using System.Xml;
 using System.Xml.Serialization;
 using Ksef.Invoices.Parsers.Serialization;
@@ -31,7 +30,7 @@ namespace Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2
                 namespaces.Add("", JPK.Namespace);
                 using (var text = new Utf8StringWriter())
                 {
-                    using (var writer = XmlWriter.Create(text, new XmlWriterSettings { Indent = indent, Encoding = Encoding.UTF8 }))
+                    using (var writer = XmlWriter.Create(text, new XmlWriterSettings { Indent = indent }))
                     {
                         CachingXmlSerializerFactory.Create<JPK>().Serialize(writer, jpk, namespaces);
                     }

@@ -231,7 +231,6 @@ Public Class KSEF
 
 
             Try
-                MsgBox("save")
 
                 ' The insert runs on its own STA thread. Join makes the invoices save one at a
                 ' time, in order.

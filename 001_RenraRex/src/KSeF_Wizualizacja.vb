@@ -224,6 +224,14 @@ Public Class KSeF_Wizualizacja
         ShowInvoiceInGrid()
     End Sub
 
+    Private Sub dgvListaFaktur_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvListaFaktur.CellDoubleClick
+        ' Double-clicking an invoice row opens that invoice in the invoice window; the header row has index -1.
+        If e.RowIndex < 0 Then Exit Sub
+        Wizualizacja.txtKsefID.Text = dgvListaFaktur.Rows(e.RowIndex).Cells(4).Value
+        Wizualizacja.show_invoice()
+        Wizualizacja.Show()
+    End Sub
+
     Private Sub Guna2Button1_Click(sender As Object, e As EventArgs)
 
         Dim upd As String = "update invoices

@@ -64,7 +64,7 @@ Public Class SMTPServer
             Dim SmtpClient As New SmtpClient
             Dim mail As New MailMessage
             SmtpClient.UseDefaultCredentials = False
-            SmtpClient.Credentials = New System.Net.NetworkCredential(txtSenderEmail.Text, txtSMTPPassword.Text)
+            SmtpClient.Credentials = New System.Net.NetworkCredential(txtSMTPUserName.Text, txtSMTPPassword.Text)
             ' A non-numeric port makes CInt throw; the Catch below reports it as a failed send.
             SmtpClient.Port = CInt(txtSMTPPort.Text)
             SmtpClient.EnableSsl = True

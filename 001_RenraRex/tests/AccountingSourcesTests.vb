@@ -132,19 +132,29 @@ Partial Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub ErpSqlServer_DiscoveryScriptEndsInItsMessage_ThenRemoveUnlinksItsFirms()
+    Public Sub ErpSqlServer_InsertsFirmsOfItsErpDatabases_LinksPlatnikFirmWithSameNip_ThenRemoveUnlinksThem()
         UseMainDatabase()
+        T9Database("erp14optima", "CREATE SCHEMA CDN", "CREATE TABLE CDN.SystemCDN (id int)", "CREATE TABLE CDN.Firma (Fir_Numer nvarchar(10), Fir_Wartosc nvarchar(40))",
+                   "INSERT INTO CDN.Firma VALUES ('1100', 'Optima 14'), ('1101', '814-000-00-01')")
+        T9Database("erp14insert", "CREATE TABLE kh__Kontrahent (id int)", "CREATE TABLE adr__Ewid (adr_TypAdresu int, adr_NIP nvarchar(20))",
+                   "INSERT INTO adr__Ewid VALUES (1, '8140000091'), (8, '814-000-00-02')")
+        T9Database("erp14enova", "CREATE TABLE DokEwidencja (id int)", "CREATE TABLE CfgAttributes (ID int, Name nvarchar(20), StrValue nvarchar(20))",
+                   "INSERT INTO CfgAttributes VALUES (1, 'NIP', '8140000093'), (2, 'NIP', '8140000003'), (3, 'NIP', '81400009  '), (4, 'REGON', '8140000094')")
+        PlatnikDatabase("erp14platnik", "CREATE TABLE kh__Kontrahent (id int)")
+        T9Database("erp14inna", "CREATE TABLE adr__Ewid (adr_TypAdresu int, adr_NIP nvarchar(20))", "INSERT INTO adr__Ewid VALUES (8, '8140000095')")
         WithForm1(Sub(f)
+                      MainSql("delete from Firmy where frm_nip like '81400000%'; insert into Firmy (frm_akronim, frm_nip, frm_status, frm_id_platnik_w_bazie) values ('Enova z Płatnika', '8140000003', 1, 5)")
                       OpenAccountingScreen(f, f.AccountingDatabases1.btnSQL)
                       f.DbOptima1.txtDataSourceSQL.Text = "localhost"
-                      Assert.Equal(1, ClickClosingMessages(f.DbOptima1.Guna2Button5))
+                      Assert.Equal(0, ClickClosingMessages(f.DbOptima1.Guna2Button5))
                       Assert.True(f.CheckSystemControl1.chkSQL.Checked)
                       Dim id = MainRows("select max(sqls_id) from SQLServers where sqls_typ = 'SQL' and sqls_nazwa = 'localhost'")(0)
-                      MainSql("delete from Firmy where frm_nip = '8140000001'; insert into Firmy (frm_akronim, frm_nip, frm_status, frm_typ_erp, frm_baza_erp_nazwa, frm_id_erp_bazy_konf)
-                          values ('Optima 8', '8140000001', 1, 'Comarch ERP Optima', 'CDN_Osemka', ?)", id)
+                      Assert.Equal({$"8140000001|erp14optima|0|Comarch ERP Optima|{id}|erp14optima", $"8140000002|erp14insert|0|Insert GT|{id}|erp14insert",
+                                    $"8140000003|Enova z Płatnika|1|Soneta Enova|{id}|erp14enova"}, MainRows(Firms8 & "81400000%' order by 1"))
 
                       Remove8(f.DbOptima1.dgvListaBazKonfSQL, id, f.DbOptima1.Guna2Button2)
-                      Assert.Equal({"8140000001|Optima 8|-100|||"}, MainRows(Firms8 & "8140000001'"))
+                      Assert.Equal({"8140000001|erp14optima|-100|||", "8140000002|erp14insert|-100|||", "8140000003|Enova z Płatnika|-100|||"},
+                                   MainRows(Firms8 & "81400000%' order by 1"))
                   End Sub)
     End Sub
 

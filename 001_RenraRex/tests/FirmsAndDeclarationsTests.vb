@@ -82,9 +82,17 @@ Partial Public Class ProgramTests
                         FirmRows(f)(0).Cells(0).Value = 1
                         Assert.Equal(0, ClickClosingMessages(k.Guna2Button1))
                         Assert.EndsWith("|-1", stored())
-                        FirmRows(f)(0).Cells(0).Value = 1
+
+                        ' A new firm's box ticked as a click does: the cell's content click, then the edit ends as the grid loses focus.
+                        MainSql("insert into Firmy (frm_akronim, frm_nip, frm_status) values ('T7-Nowa', '7770000009', 0)")
+                        k.chkNotActive.Checked = False
+                        k.txtKontrahent.Text = "T7-Nowa"
+                        Assert.Equal(0, ClosingMessages(AddressOf f.ShowFirmList))
+                        k.dgvListaFirm.CurrentCell = FirmRows(f)(0).Cells(0)
+                        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(k.dgvListaFirm, {New DataGridViewCellEventArgs(0, 0)})
+                        k.dgvListaFirm.EndEdit()
                         Assert.Equal(0, ClickClosingMessages(k.Guna2Button2))
-                        Assert.EndsWith("|1", stored())
+                        Assert.Equal("1", MainSql("select frm_status from Firmy where frm_akronim = 'T7-Nowa'").ToString())
                     End Sub)
     End Sub
 

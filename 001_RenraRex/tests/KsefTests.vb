@@ -18,18 +18,21 @@ Partial Public Class ProgramTests
 </Faktura>"
     End Function
 
-    ' Pumps the window's messages and closes the message boxes of any thread until done.
-    Private Shared Sub PumpUntil(done As Func(Of Boolean))
-        Dim until = Now.AddSeconds(60)
+    ' Pumps the window's messages and closes the message boxes of any thread until done; returns how
+    ' many were closed.
+    Private Shared Function PumpUntil(done As Func(Of Boolean)) As Integer
+        Dim until = Now.AddSeconds(60), closed = 0
         While Not done() AndAlso Now < until
             For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(w) w.Modal).ToList()
                 box.Invoke(New MethodInvoker(AddressOf box.Close))
+                closed += 1
             Next
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End While
         Assert.True(done())
-    End Sub
+        Return closed
+    End Function
 
     ' Mono's WindowsFormsSynchronizationContext posts to the first UI thread of the process; each test
     ' window has a thread of its own, so its awaits are posted to that window's thread here.
@@ -78,7 +81,7 @@ Partial Public Class ProgramTests
                       f.btnKSeF_download.PerformClick()
                       Threading.SynchronizationContext.SetSynchronizationContext(New WindowContext With {.Window = f})
                       f.Ksef1.btnStart.PerformClick()
-                      PumpUntil(Function() f.Ksef1.uxLogField.Text.Contains("Koniec."))
+                      Assert.Equal(0, PumpUntil(Function() f.Ksef1.uxLogField.Text.Contains("Koniec.")))
                       Assert.Contains("Wystąpił błąd dla firmy: PKT Firma C", f.Ksef1.uxLogField.Text)
                       Assert.Contains("21301", f.Ksef1.uxLogField.Text)
                   End Sub)
@@ -107,7 +110,7 @@ Partial Public Class ProgramTests
                       Dim v = f.KSeF_Wizualizacja1
                       Dim shown = Function() v.dgvListaFaktur.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(3).Value)).Where(Function(nr) nr.StartsWith("PKT/L")).ToArray()
                       Assert.Equal({"PKT/L1", "PKT/L2"}, shown())
-                      v.txtKontrahentName.Text = "Lista PKT/L2"
+                      v.txtKontrahentName.Text = "lista pkt/l2"
                       v.btnFiltruj.PerformClick()
                       Assert.Equal({"PKT/L2"}, shown())
                       v.txtKontrahentName.Text = ""
@@ -126,21 +129,27 @@ Partial Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub InvoiceWindow_ShowsTheInvoice_AndReopensWhereItWasLeft()
+    Public Sub InvoiceWindow_OpensOnDoubleClickInTheList_AndReopensWhereItWasLeft()
         UseMainDatabase()
         MainSql("delete from Invoices where inv_nr = 'PKT/W1'")
         AddKsefInvoice("PKT/W1", "1", LastMonth)
         WithForm1(Sub(f)
-                      Dim w As New Wizualizacja()
-                      w.Show()
-                      w.txtKsefID.Text = "KSEF-PKT/W1"
-                      w.show_invoice()
+                      f.btnKSEF_Wiz.PerformClick()
+                      Dim grid = f.KSeF_Wizualizacja1.dgvListaFaktur
+                      Dim doubleClick = Sub()
+                                            Dim row = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(3).Value = "PKT/W1")
+                                            GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(3, row.Index)})
+                                        End Sub
+                      doubleClick()
+                      Dim w = Global.RenraRex.My.MyProject.Forms.Wizualizacja
+                      Assert.True(w.Visible)
                       Assert.Contains("Numer KSeF: KSEF-PKT/W1", w.wvInvoice.Document)
                       w.Location = New Point(40, 30)
                       w.Size = New Size(900, 700)
                       w.Close()
-                      Dim again As New Wizualizacja()
-                      again.Show()
+                      doubleClick()
+                      Dim again = Global.RenraRex.My.MyProject.Forms.Wizualizacja
+                      Assert.NotSame(w, again)
                       Assert.Equal(New Rectangle(40, 30, 900, 700), again.Bounds)
                       again.Close()
                   End Sub)

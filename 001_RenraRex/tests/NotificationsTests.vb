@@ -285,7 +285,7 @@ Partial Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub SmtpScreen_WrongPasswordFails_ThenTestMailTicksEmail()
+    Public Sub SmtpScreen_WrongPasswordFails_ThenTestMailLogsInWithUserNameAndTicksEmail()
         WithT9(Sub(f)
                    ' The program reads podatki.txt from the current folder, its own when started from there.
                    IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
@@ -293,7 +293,7 @@ Partial Public Class ProgramTests
                    f.Ustawienia1.btnEmail.PerformClick()
                    f.EmailUstawienia1.btnSMTP.PerformClick()
                    Dim s = f.StmpServer1
-                   s.txtSenderEmail.Text = "biuro@example.test"
+                   s.txtSenderEmail.Text = "kasia@example.test"
                    s.txtSenderName.Text = "Biuro T9"
                    s.txtSMTPUserName.Text = "biuro@example.test"
                    s.txtSMTPAddress.Text = "smtp.example.test"

@@ -212,6 +212,18 @@ Namespace Guna.UI2.WinForms
         Protected Overrides Sub OnCellLeave(e As DataGridViewCellEventArgs)
             If e.RowIndex < Rows.Count AndAlso e.ColumnIndex < Columns.Count Then MyBase.OnCellLeave(e)
         End Sub
+
+        ' As on Windows, a check box cell that the user ticks or unticks holds its column's TrueValue or
+        ' FalseValue: Mono's edit commits a Boolean, replaced here while the cell is still in edit mode.
+        Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
+            Dim cell = If(e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0, TryCast(Rows(e.RowIndex).Cells(e.ColumnIndex), DataGridViewCheckBoxCell), Nothing)
+            Dim value = If(cell IsNot Nothing AndAlso cell.IsInEditMode AndAlso TypeOf cell.Value Is Boolean, If(CBool(cell.Value), cell.TrueValue, cell.FalseValue), Nothing)
+            If value Is Nothing Then
+                MyBase.OnCellValueChanged(e)
+            Else
+                cell.Value = value
+            End If
+        End Sub
     End Class
 
     Public Class GridThemeStyle

@@ -113,7 +113,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteReader() As OleDbDataReader
-            Return New OleDbDataReader(ToOdbc().ExecuteReader())
+            Return New OleDbDataReader(If(TSql.CursorBatch(CommandText, Connection), ToOdbc().ExecuteReader()))
         End Function
 
         Public Function ExecuteNonQuery() As Integer

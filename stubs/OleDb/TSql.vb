@@ -1,6 +1,7 @@
 ' Part of the System.Data.OleDb stand-in (OleDb.vb): turns the T-SQL forms the program's SQL and its
-' schema script use into PostgreSQL, and prepares each database it opens (schema dbo, the SQL Server
-' functions called, a text + text operator).
+' schema script use into PostgreSQL, runs its cursor batches (CursorBatch), and prepares each database
+' it opens (schema dbo, the SQL Server functions called, a text + text operator).
+Imports System.Data.Common
 Imports System.Data.Odbc
 Imports System.Globalization
 Imports System.Text.RegularExpressions
@@ -11,7 +12,7 @@ Namespace Global.System.Data.OleDb
         Private ReadOnly Tokens As New Regex("'(?:[^']|'')*'|""[^""]*""|\[[^\]]*\]|--[^\n]*|/\*[\s\S]*?\*/|[A-Za-z_@#][\w@#$]*|\d+(?:\.\d+)?|\s+|.")
         ' After these words a string is a value; after any other word, a number or ")" it names a column.
         Private ReadOnly ValueWords As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
-            "select", "when", "then", "else", "like", "and", "or", "not", "between", "in", "values", "set", "where",
+            "select", "when", "then", "else", "like", "ilike", "and", "or", "not", "between", "in", "values", "set", "where",
             "on", "by", "is", "return", "distinct", "default", "case", "having", "interval", "date", "timestamp"}
         Private Const Ic As StringComparison = StringComparison.OrdinalIgnoreCase
 
@@ -24,6 +25,10 @@ Namespace Global.System.Data.OleDb
                 ElseIf t(i).StartsWith("[") Then
                     Dim n = t(i).Substring(1, t(i).Length - 2)
                     t(i) = If(Regex.IsMatch(n, "^[A-Za-z_]\w*$"), n, """" & n & """")
+                ElseIf t(i).Equals("like", Ic) Then
+                    t(i) = "ILIKE" ' SQL Server's default collation compares text in any case
+                ElseIf t(i).StartsWith("#") Then
+                    t(i) = "pg_temp." & t(i).Substring(1)
                 ElseIf t(i).Equals("GO", Ic) AndAlso (i = 0 OrElse t(i - 1).Contains(vbLf)) AndAlso (i = t.Count - 1 OrElse t(i + 1).Contains(vbLf)) Then
                     t(i) = ";"
                 End If
@@ -98,6 +103,61 @@ Namespace Global.System.Data.OleDb
             Return String.Concat(t)
         End Function
 
+        ' Stands in for SQL Server running a batch that walks cursors and runs dynamic SQL built from each
+        ' row (DECLARE c CURSOR FOR <query> ... FETCH NEXT FROM c INTO @row ... SET @cmd = <string
+        ' expression> EXEC sp_executesql @cmd ... DEALLOCATE c), which PostgreSQL can't run: the statements
+        ' before the first cursor run as they are; for each cursor row the command is built from its
+        ' expression, and each parenthesised query in it over that row's database ([db].[schema].[table])
+        ' runs in that database and stands in as its value (EXISTS as true or false, comparing
+        ' INFORMATION_SCHEMA.TABLES names in any case as SQL Server's default collation does); the
+        ' batch's last statement gives the rows. Returns Nothing for SQL without a cursor.
+        Function CursorBatch(sql As String, c As OleDbConnection) As OdbcDataReader
+            Dim blocks = Regex.Matches(sql, "DECLARE\s+(\w+)\s+CURSOR\s+FOR\s+([\s\S]*?)\s+OPEN\s+\1\b[\s\S]*?\bINTO\s+(@\w+)[\s\S]*?\bSET\s+(@\w+)\s*=\s*" &
+                "((?:'(?:[^']|'')*'|@\w+|\+|\s)+)EXEC\s+sp_executesql\s+\4\b[\s\S]*?DEALLOCATE\s+\1\b", RegexOptions.IgnoreCase)
+            If blocks.Count = 0 Then Return Nothing
+            Dim head = Regex.Replace(sql.Substring(0, blocks(0).Index), "DECLARE\s+@\w+\s+\w+(\s*\([^)]*\))?", "", RegexOptions.IgnoreCase)
+            Dim run = Function(text As String, con As OleDbConnection, values As IEnumerable(Of Object)) As OleDbCommand
+                          Dim command As New OleDbCommand(text, con)
+                          For Each v In values
+                              command.Parameters.AddWithValue("?", v)
+                          Next
+                          Return command
+                      End Function
+            run(head, c, {}).ExecuteNonQuery()
+            For Each b As Match In blocks
+                Dim rows As New List(Of String)
+                Using r = run(b.Groups(2).Value, c, {}).ExecuteReader()
+                    While r.Read()
+                        rows.Add(Convert.ToString(r(0)))
+                    End While
+                End Using
+                For Each row In rows
+                    Dim text = String.Concat(Regex.Matches(b.Groups(5).Value, "'((?:[^']|'')*)'|@\w+").Cast(Of Match).Select(
+                        Function(m) If(m.Groups(1).Success, m.Groups(1).Value.Replace("''", "'"),
+                                       If(m.Value.Equals(b.Groups(3).Value, Ic), row, m.Value))))
+                    Dim b2 As New DbConnectionStringBuilder() With {.ConnectionString = c.ConnectionString}
+                    b2("Initial Catalog") = row
+                    Dim values As New List(Of Object), prefix = "[" & row & "]."
+                    text = Regex.Replace(text, "(EXISTS\s*)?\(((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!)))\)", Function(m As Match)
+                        If Not m.Value.Contains(prefix) Then Return m.Value
+                        Using other As New OleDbConnection(b2.ConnectionString)
+                            other.Open()
+                            Dim query = m.Groups(2).Value.Replace(prefix, "")
+                            If Not m.Groups(1).Success Then
+                                values.Add(run("SELECT (" & query & ")", other, {}).ExecuteScalar())
+                                Return "?"
+                            End If
+                            query = Regex.Replace(query, "\[?INFORMATION_SCHEMA\]?\.\[?TABLES\]?", "(SELECT table_schema::text COLLATE dbo.ci AS TABLE_SCHEMA, table_name::text COLLATE dbo.ci AS TABLE_NAME FROM information_schema.tables) t", RegexOptions.IgnoreCase)
+                            Return If(CInt(run("SELECT CASE WHEN EXISTS (" & query & ") THEN 1 ELSE 0 END", other, {}).ExecuteScalar()) = 1, "1=1", "1=0")
+                        End Using
+                    End Function)
+                    run(text, c, values).ExecuteNonQuery()
+                Next
+            Next
+            Dim last = blocks(blocks.Count - 1)
+            Return run(sql.Substring(last.Index + last.Length), c, {}).ToOdbc().ExecuteReader()
+        End Function
+
         Private Function SqlType(s As String) As String
             Select Case Regex.Replace(s.ToLowerInvariant(), "\s", "")
                 Case "nvarchar(max)", "varchar(max)", "ntext" : Return "text"
@@ -152,21 +212,25 @@ Namespace Global.System.Data.OleDb
 
         ' Created once per database, under a lock, as connections may open it at the same time; the
         ' check under the lock reads the catalog itself, as the catalog cache may not have seen it yet.
-        Private Const Unprepared = "to_regoperator('dbo.+(text,text)') IS NULL"
+        Private Const Unprepared = "to_regprocedure('dbo.len(text)') IS NULL"
         Private Const Preparation = "DO $p$ BEGIN
             PERFORM pg_advisory_xact_lock(1433);
-            IF NOT EXISTS (SELECT FROM pg_operator o JOIN pg_namespace n ON n.oid = o.oprnamespace WHERE nspname = 'dbo' AND oprname = '+') THEN
+            IF NOT EXISTS (SELECT FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace WHERE nspname = 'dbo' AND proname = 'len') THEN
                 CREATE SCHEMA IF NOT EXISTS dbo;
                 CREATE SCHEMA IF NOT EXISTS sys;
                 CREATE COLLATION IF NOT EXISTS dbo.ci (provider = icu, locale = 'und-u-ks-level2', deterministic = false);
-                CREATE OR REPLACE VIEW sys.databases AS SELECT datname::text COLLATE dbo.ci AS name, oid::int AS database_id FROM pg_database;
+                CREATE OR REPLACE VIEW sys.databases AS SELECT (CASE datname WHEN 'postgres' THEN 'master' ELSE datname END)::text COLLATE dbo.ci AS name,
+                    oid::int AS database_id FROM pg_database WHERE NOT datistemplate;
                 CREATE OR REPLACE FUNCTION dbo.getdate() RETURNS timestamp STABLE LANGUAGE sql AS 'SELECT localtimestamp';
                 CREATE OR REPLACE FUNCTION dbo.getutcdate() RETURNS timestamp STABLE LANGUAGE sql AS $f$SELECT now() AT TIME ZONE 'UTC'$f$;
                 CREATE OR REPLACE FUNCTION dbo.year(timestamp) RETURNS int IMMUTABLE LANGUAGE sql AS 'SELECT extract(year FROM $1)::int';
                 CREATE OR REPLACE FUNCTION dbo.month(timestamp) RETURNS int IMMUTABLE LANGUAGE sql AS 'SELECT extract(month FROM $1)::int';
                 CREATE OR REPLACE FUNCTION dbo.format(timestamp, text) RETURNS text STABLE LANGUAGE sql
                     AS $f$SELECT to_char($1, replace(replace($2, 'yyyy', 'YYYY'), 'dd', 'DD'))$f$;
-                CREATE OPERATOR dbo.+ (LEFTARG = text, RIGHTARG = text, FUNCTION = textcat);
+                CREATE OR REPLACE FUNCTION dbo.len(text) RETURNS int IMMUTABLE LANGUAGE sql AS 'SELECT length(rtrim($1))';
+                IF NOT EXISTS (SELECT FROM pg_operator o JOIN pg_namespace n ON n.oid = o.oprnamespace WHERE nspname = 'dbo' AND oprname = '+') THEN
+                    CREATE OPERATOR dbo.+ (LEFTARG = text, RIGHTARG = text, FUNCTION = textcat);
+                END IF;
             END IF;
         END $p$"
 

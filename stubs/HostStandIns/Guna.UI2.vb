@@ -295,6 +295,7 @@ Namespace Guna.UI2.WinForms
         End Sub
 
         Public Property ControlBoxType As ControlBoxType = ControlBoxType.CloseBox
+        Private maximised As Boolean
         Public Property IconColor As Color = Color.Black
         Public Property CustomizableEdges As New CustomizableEdges
         Public Property ShadowDecoration As New ShadowDecoration
@@ -308,6 +309,13 @@ Namespace Guna.UI2.WinForms
             End Set
         End Property
 
+        ' The state the form is created in, read before its window is mapped.
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            Dim f = FindForm()
+            maximised = f IsNot Nothing AndAlso f.WindowState = FormWindowState.Maximized
+        End Sub
+
         Protected Overrides Sub OnClick(e As EventArgs)
             MyBase.OnClick(e)
             Dim f = FindForm()
@@ -316,7 +324,17 @@ Namespace Guna.UI2.WinForms
                 Case ControlBoxType.MinimizeBox
                     f.WindowState = FormWindowState.Minimized
                 Case ControlBoxType.MaximizeBox
-                    f.WindowState = If(f.WindowState = FormWindowState.Maximized, FormWindowState.Normal, FormWindowState.Maximized)
+                    ' Mono on 64-bit X11 reads a maximised window's state as Normal, and so never sends the
+                    ' restore: the box keeps the state it set, and maps the window again to restore it.
+                    If maximised OrElse f.WindowState = FormWindowState.Maximized Then
+                        f.WindowState = FormWindowState.Normal
+                        f.Hide()
+                        f.Show()
+                        maximised = False
+                    Else
+                        f.WindowState = FormWindowState.Maximized
+                        maximised = True
+                    End If
                 Case Else
                     f.Close()
             End Select

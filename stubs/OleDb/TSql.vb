@@ -135,12 +135,12 @@ Namespace Global.System.Data.OleDb
                     Dim text = String.Concat(Regex.Matches(b.Groups(5).Value, "'((?:[^']|'')*)'|@\w+").Cast(Of Match).Select(
                         Function(m) If(m.Groups(1).Success, m.Groups(1).Value.Replace("''", "'"),
                                        If(m.Value.Equals(b.Groups(3).Value, Ic), row, m.Value))))
-                    Dim b2 As New DbConnectionStringBuilder() With {.ConnectionString = c.ConnectionString}
-                    b2("Initial Catalog") = row
+                    Dim rowDatabase As New DbConnectionStringBuilder() With {.ConnectionString = c.ConnectionString}
+                    rowDatabase("Initial Catalog") = row
                     Dim values As New List(Of Object), prefix = "[" & row & "]."
                     text = Regex.Replace(text, "(EXISTS\s*)?\(((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!)))\)", Function(m As Match)
                         If Not m.Value.Contains(prefix) Then Return m.Value
-                        Using other As New OleDbConnection(b2.ConnectionString)
+                        Using other As New OleDbConnection(rowDatabase.ConnectionString)
                             other.Open()
                             Dim query = m.Groups(2).Value.Replace(prefix, "")
                             If Not m.Groups(1).Success Then

@@ -198,8 +198,8 @@ Public Class KSEF
                 accountNr = "brak numeru"
             End If
 
-            Dim paymentDate As String
-            Dim paid As Integer
+            Dim paymentDate As String = Nothing
+            Dim paid As Integer = 0
             If deserializatedFaktura.Value.Fa.Platnosc?.DataZaplaty IsNot Nothing Then
                 paymentDate = Year(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty) & "-" & Format(Month(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty), "00") & "-" & Format(DateAndTime.Day(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty), "00")
                 ' A set payment date stores the word "zapłacono" with paid = 1 instead of the

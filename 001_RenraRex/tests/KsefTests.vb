@@ -53,12 +53,16 @@ Partial Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub KsefDownload_TwoFirmsAndAWrongToken_StoresEachInvoiceOnce_AndLogsTheError()
+    Public Sub KsefDownload_TwoFirmsAndAWrongToken_StoresEachInvoiceOnce_PaidAsItsOwn_AndLogsTheError()
         UseMainDatabase()
-        Dim sale = KsefXml("6610000001", "6610000091", "PKT/1", LastMonth.AddDays(9), "<Platnosc><Zaplacono>1</Zaplacono><DataZaplaty>" & LastMonth.AddDays(9).ToString("yyyy-MM-dd") & "</DataZaplaty></Platnosc>")
-        Dim purchase = KsefXml("6610000092", "6610000002", "PKT/2", LastMonth.AddDays(20), "")
-        File.WriteAllText(Path.Combine(KsefData, "invoices", "program-ksef-tests-sale.xml"), sale)
-        File.WriteAllText(Path.Combine(KsefData, "invoices", "program-ksef-tests-purchase.xml"), purchase)
+        ' Firm A's paid sale is saved before its unpaid one, which has only a due date.
+        Dim xmls As New Dictionary(Of String, String) From {
+            {"PKT/1", KsefXml("6610000001", "6610000091", "PKT/1", LastMonth.AddDays(9), "<Platnosc><Zaplacono>1</Zaplacono><DataZaplaty>" & LastMonth.AddDays(9).ToString("yyyy-MM-dd") & "</DataZaplaty></Platnosc>")},
+            {"PKT/2", KsefXml("6610000092", "6610000002", "PKT/2", LastMonth.AddDays(20), "")},
+            {"PKT/3", KsefXml("6610000001", "6610000091", "PKT/3", LastMonth.AddDays(15), "<Platnosc><TerminPlatnosci><Termin>" & LastMonth.AddDays(29).ToString("yyyy-MM-dd") & "</Termin></TerminPlatnosci></Platnosc>")}}
+        For Each x In xmls
+            File.WriteAllText(Path.Combine(KsefData, "invoices", "program-ksef-tests-" & x.Key.Replace("/", "") & ".xml"), x.Value)
+        Next
         Dim tokens = Path.Combine(KsefData, "tokens.txt")
         For Each nip In {"6610000001", "6610000002"}
             If Not File.ReadLines(tokens).Contains($"{nip} token-{nip}") Then File.AppendAllText(tokens, $"{nip} token-{nip}{vbLf}")
@@ -90,11 +94,11 @@ Partial Public Class ProgramTests
         Dim rows As New List(Of String)
         While r.Read()
             rows.Add($"{r(0)} {r(1)} {r(4):0.00} {r(5)} {r(6)} {r(7)}")
-            Assert.Equal(If(r(1) = "1", sale, purchase), r(3))
+            Assert.Equal(xmls(r(0)), r(3))
             Assert.Equal(r(3), File.ReadAllText(Path.Combine(bin, "Invoices", r(2) & ".xml")))
         End While
         r.Close()
-        Assert.Equal({"PKT/1 1 123.00 1 zapłacono PKT Sprzedawca 6610000001", "PKT/2 2 123.00 0  PKT Sprzedawca 6610000092"}, rows.ToArray())
+        Assert.Equal({"PKT/1 1 123.00 1 zapłacono PKT Sprzedawca 6610000001", "PKT/2 2 123.00 0  PKT Sprzedawca 6610000092", "PKT/3 1 123.00 0  PKT Sprzedawca 6610000001"}, rows.ToArray())
         MainSql("delete from Firmy where frm_nip like '661000000_'")
     End Sub
 

@@ -76,6 +76,8 @@ Partial Public Class ProgramTests
         Next
         MainSql("delete from Invoices where inv_nr like 'PKT/%'")
         MainSql("delete from Firmy where frm_nip like '661000000_'")
+        ' Only these firms are on the KSeF list: other tests' firms lose their tokens.
+        MainSql("update Firmy set frm_KSEF_token = null")
         For Each firm In {"A 6610000001 token-6610000001", "C 6610000003 zly-token", "B 6610000002 token-6610000002"}
             Dim v = firm.Split(" "c)
             MainSql("insert into Firmy (frm_akronim, frm_nip, frm_status, frm_KSEF_system, frm_KSEF_token) values (?, ?, 1, 'TEST', ?)", "PKT Firma " & v(0), v(1), v(2))

@@ -213,6 +213,13 @@ Namespace Guna.UI2.WinForms
             If e.RowIndex < Rows.Count AndAlso e.ColumnIndex < Columns.Count Then MyBase.OnCellLeave(e)
         End Sub
 
+        ' Mono's Columns.Insert moves the cells on but leaves the current cell's address, so the next
+        ' click on that address edits the moved cell (after a load, the hidden id): no cell stays current.
+        Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
+            MyBase.OnColumnAdded(e)
+            If CurrentCell IsNot Nothing AndAlso CurrentCell.ColumnIndex <> CurrentCellAddress.X Then CurrentCell = Nothing
+        End Sub
+
         ' As on Windows, a check box cell that the user ticks or unticks holds its column's TrueValue or
         ' FalseValue: Mono's edit commits a Boolean, replaced here while the cell is still in edit mode.
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
@@ -223,6 +230,33 @@ Namespace Guna.UI2.WinForms
             Else
                 cell.Value = value
             End If
+        End Sub
+
+        ' Mono reads a check box cell as ticked only when it holds a Boolean. As on Windows, its column's
+        ' TrueValue or a non-zero number counts as ticked, and anything else as empty.
+        Private Shared Function Ticked(cell As DataGridViewCheckBoxCell, value As Object) As Boolean
+            Return Equals(value, cell.TrueValue) OrElse (TypeOf value Is Boolean OrElse TypeOf value Is Integer) AndAlso CBool(value)
+        End Function
+
+        ' So the edit starts from the cell's state, and a click on a ticked box unticks it.
+        Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+            MyBase.OnCellBeginEdit(e)
+            Dim cell = TryCast(Rows(e.RowIndex).Cells(e.ColumnIndex), DataGridViewCheckBoxCell)
+            If e.Cancel OrElse cell Is Nothing Then Return
+            cell.EditingCellFormattedValue = Ticked(cell, cell.Value)
+            cell.EditingCellValueChanged = True
+        End Sub
+
+        ' And it is drawn so: as edited while in the editor, else from its value.
+        Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
+            MyBase.OnCellPainting(e)
+            Dim cell = If(e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0, TryCast(Rows(e.RowIndex).Cells(e.ColumnIndex), DataGridViewCheckBoxCell), Nothing)
+            If e.Handled OrElse cell Is Nothing Then Return
+            Dim v = If(cell.IsInEditMode AndAlso cell.EditingCellValueChanged, cell.EditingCellFormattedValue, e.Value)
+            e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
+            Dim box = New Point(e.CellBounds.X + (e.CellBounds.Width - 13) \ 2, e.CellBounds.Y + (e.CellBounds.Height - 13) \ 2)
+            CheckBoxRenderer.DrawCheckBox(e.Graphics, box, If(Ticked(cell, v), VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+            e.Handled = True
         End Sub
     End Class
 

@@ -28,6 +28,7 @@ namespace Ksef.Invoices.Parsers.Tests
         [Theory]
         [InlineData("<Faktura xmlns=\"http://crd.gov.pl/wzor/2023/06/29/12648/\"><Naglowek>")]
         [InlineData("<html><body/></html>")]
+        [InlineData("<Faktura xmlns=\"http://crd.gov.pl/wzor/2023/06/29/12648/\"><Naglowek><DataWytworzeniaFa>wczoraj</DataWytworzeniaFa></Naglowek></Faktura>")]
         public void TextThatIsNoInvoiceIsInvalid(string xml)
         {
             Assert.Throws<InvalidInvoiceXmlException>(() => XmlToHtmlTransformer.Transform(xml, "id", ""));

@@ -87,7 +87,7 @@ namespace Ksef.Invoices.XmlTransformers
             {
                 // A well-formed Faktura of another schema (e.g. FA(1) or FA(3)) is a version problem.
                 var root = RootName(xml);
-                if (root?.LocalName == "Faktura")
+                if (root?.LocalName == "Faktura" && root.NamespaceName != "http://crd.gov.pl/wzor/2023/06/29/12648/")
                 {
                     throw new InvoiceVersionNotSupportedException($"Nieobsługiwana wersja faktury ({root.NamespaceName}).");
                 }

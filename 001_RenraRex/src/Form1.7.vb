@@ -220,8 +220,7 @@ Partial Public Class Form1
 
     Private Sub btnKonfiguracja_Click(sender As Object, e As EventArgs) Handles btnKonfiguracja.Click
         Panel_drugi.Visible = True
-        Ustawienia1.Visible = True
-        Ustawienia1.BringToFront()
+        Ustawienia.PokazMenu(Ustawienia1)
     End Sub
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click

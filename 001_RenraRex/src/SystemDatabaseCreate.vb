@@ -43,7 +43,6 @@ Public Class SystemDatabaseCreate
             My.Settings.BazaGlownaConnectionString = connStr
             My.Settings.Save()
             Form1.conn = polaczenie
-            Form1.CheckSystemControl1.chkBazaGlowna.Checked = True
             Form1.initial_check()
             Me.Visible = False
         Catch ex As Exception

@@ -120,8 +120,9 @@ Partial Public Class ProgramTests
                       v.btnFiltruj.PerformClick()
                       Assert.Equal({"PKT/L2"}, shown())
                       v.txtKontrahentName.Text = ""
-                      v.Guna2CustomCheckBox1.Checked = False
-                      v.btnFiltruj.PerformClick()
+                      ' Unticking the sales box filters at once.
+                      GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.Guna2CustomCheckBox1, {EventArgs.Empty})
+                      Assert.False(v.Guna2CustomCheckBox1.Checked)
                       Assert.Equal({"PKT/L2"}, shown())
 
                       Dim row = v.dgvListaFaktur.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(3).Value = "PKT/L2")

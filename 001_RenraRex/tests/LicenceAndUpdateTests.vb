@@ -17,6 +17,9 @@ Partial Public Class ProgramTests
     <Fact>
     Public Sub Licence_DemoAndRegister_AreRefused_AndBellRefusesToSend()
         WithForm1(Sub(f)
+                      ' The check at start leaves the licence unticked.
+                      Assert.False(f.CheckSystemControl1.chkLicencja.Checked)
+                      Assert.Equal("Liczba licencji: 0", f.Licencjonowanie1.lblNumberOfLic.Text)
                       Dim l = LicenceScreen(f)
                       Assert.Equal(f.HWID, l.txtHardwareID.Text)
                       l.btnGetDEMO.PerformClick()

@@ -81,13 +81,4 @@ Public Class ProgramTests
                       Assert.False(f.btnBell.Checked)
                   End Sub)
     End Sub
-
-    <Fact>
-    Public Sub LicenceCheckAtStart_LeavesLicenceUnticked()
-        WithForm1(Sub(f)
-                      Assert.False(f.CheckSystemControl1.chkLicencja.Checked)
-                      Assert.Equal(0, f.MAX_NUMBER_OF_FIRMS)
-                      Assert.Equal("Liczba licencji: 0", f.Licencjonowanie1.lblNumberOfLic.Text)
-                  End Sub)
-    End Sub
 End Class

@@ -2,8 +2,8 @@
 // calls the KSeF download makes (online/Session/AuthorisationChallenge, online/Session/InitToken,
 // online/Query/Invoice/Sync, online/Invoice/Get/{ksefReferenceNumber}), written from those callers.
 // Files, under /var/lib/renrarex-stubs/ksef/ (made by stubs/setup):
-//   invoices/*.xml   FA(2) invoices; each header (KSeF number, dates, amounts, parties) is computed
-//                    from its file, read again on every request.
+//   invoices/*.xml   FA(2) invoices; each header (KSeF and invoice numbers, amounts), its parties and
+//                    its invoicing date are computed from its file, read again on every request.
 //   tokens.txt       one firm a line: "<NIP> <KSeF token>".
 //   private_key.pem  the RSA key InitToken decrypts with; its public half is what the program reads
 //                    as Certificates/env_{prod,test,demo}_publicKey.pem.
@@ -26,8 +26,8 @@ static class KsefStandIn
     static readonly XNamespace SvcTypes = "http://ksef.mf.gov.pl/schema/gtw/svc/types/2021/10/01/0001";
     static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
 
-    // Issued challenges (challenge -> context type, NIP and its timestamp in ms) and open sessions (token -> NIP).
-    static readonly ConcurrentDictionary<string, (string Type, string Nip, long Ms)> Challenges = new();
+    // Issued challenges (challenge -> NIP and its timestamp in ms) and open sessions (token -> NIP).
+    static readonly ConcurrentDictionary<string, (string Nip, long Ms)> Challenges = new();
     static readonly ConcurrentDictionary<string, string> Sessions = new();
 
     record Invoice(string Path, string KsefNumber, DateTime InvoicingDate, string? SellerNip, string? BuyerNip, object Header);
@@ -62,7 +62,7 @@ static class KsefStandIn
 
             var now = DateTimeOffset.FromUnixTimeMilliseconds(DateTimeOffset.UtcNow.ToUnixTimeMilliseconds());
             var challenge = Reference("CR");
-            Challenges[challenge] = (type, nip, now.ToUnixTimeMilliseconds());
+            Challenges[challenge] = (nip, now.ToUnixTimeMilliseconds());
             return Results.Json(new { timestamp = Stamp(now), challenge }, statusCode: 201);
         });
 
@@ -86,12 +86,7 @@ static class KsefStandIn
 
             var session = RandomNumberGenerator.GetHexString(64);
             Sessions[session] = nip;
-            return Results.Json(new
-            {
-                timestamp = Stamp(DateTimeOffset.UtcNow),
-                referenceNumber = Reference("SE"),
-                sessionToken = new { token = session, context = new { contextIdentifier = new { type = issued.Type, identifier = nip } } }
-            }, statusCode: 201);
+            return Results.Json(new { sessionToken = new { token = session } }, statusCode: 201);
         });
 
         api.MapPost("/online/Query/Invoice/Sync", async (HttpContext ctx) =>
@@ -116,15 +111,7 @@ static class KsefStandIn
                 .Where(i => subject(i) && i.InvoicingDate >= from && i.InvoicingDate <= to)
                 .OrderBy(i => i.InvoicingDate).ThenBy(i => i.KsefNumber)
                 .ToList();
-            return Results.Json(new
-            {
-                timestamp = Stamp(DateTimeOffset.UtcNow),
-                referenceNumber = Reference("QS"),
-                numberOfElements = found.Count,
-                pageSize = size,
-                pageOffset = offset,
-                invoiceHeaderList = found.Skip(offset * size).Take(size).Select(i => i.Header)
-            });
+            return Results.Json(new { invoiceHeaderList = found.Skip(offset * size).Take(size).Select(i => i.Header) });
         });
 
         api.MapGet("/online/Invoice/Get/{ksefReferenceNumber}", (HttpContext ctx, string ksefReferenceNumber) =>
@@ -185,24 +172,9 @@ static class KsefStandIn
         {
             invoiceReferenceNumber = Value(invoice, "P_2"),
             ksefReferenceNumber = ksefNumber,
-            invoiceHash = new { hashSHA = new { algorithm = "SHA-256", encoding = "Base64", value = Convert.ToBase64String(hash) }, fileSize = bytes.Length },
-            invoicingDate = date.ToString("yyyy-MM-dd", Inv),
-            acquisitionTimestamp = Value(root.Element(fa + "Naglowek"), "DataWytworzeniaFa"),
-            subjectBy = new
-            {
-                issuedByIdentifier = new { type = "onip", identifier = sellerNip },
-                issuedByName = new { type = "fn", fullName = Value(seller, "Nazwa") }
-            },
-            subjectTo = new
-            {
-                issuedToIdentifier = new { type = buyerNip is null ? "none" : "onip", identifier = buyerNip },
-                issuedToName = new { type = "fn", fullName = Value(buyer, "Nazwa") }
-            },
             net = Sum("^P_13_"),
             vat = Sum(@"^P_14_\d$"),
-            gross = Value(invoice, "P_15"),
-            currency = Value(invoice, "KodWaluty"),
-            invoiceType = Value(invoice, "RodzajFaktury")
+            gross = Value(invoice, "P_15")
         });
     }
 

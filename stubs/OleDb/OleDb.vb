@@ -12,9 +12,6 @@ Namespace Global.System.Data.OleDb
         Friend ReadOnly Odbc As New OdbcConnection()
         Public Property ConnectionString As String
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(connectionString As String)
             Me.ConnectionString = connectionString
         End Sub
@@ -176,7 +173,6 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbDataAdapter
-        Implements IDisposable
         Public Property SelectCommand As OleDbCommand
 
         Public Function Fill(dataTable As DataTable) As Integer
@@ -184,9 +180,6 @@ Namespace Global.System.Data.OleDb
                 Return a.Fill(dataTable)
             End Using
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
 End Namespace

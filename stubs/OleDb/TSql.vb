@@ -29,8 +29,6 @@ Namespace Global.System.Data.OleDb
                     t(i) = "ILIKE" ' SQL Server's default collation compares text in any case
                 ElseIf t(i).StartsWith("#") Then
                     t(i) = "pg_temp." & t(i).Substring(1)
-                ElseIf t(i).Equals("GO", Ic) AndAlso (i = 0 OrElse t(i - 1).Contains(vbLf)) AndAlso (i = t.Count - 1 OrElse t(i + 1).Contains(vbLf)) Then
-                    t(i) = ";"
                 End If
             Next
             For i = 0 To t.Count - 1
@@ -41,7 +39,7 @@ Namespace Global.System.Data.OleDb
                 ElseIf t(i).StartsWith("'") AndAlso (t(p) = ")" OrElse t(p).StartsWith("""") OrElse Char.IsDigit(t(p)(0)) OrElse
                         (IsWord(t(p)) AndAlso Not ValueWords.Contains(t(p)))) Then
                     t(i) = "AS " & AliasName(t, i, t(i).Substring(1, t(i).Length - 2).Replace("''", "'"))
-                ElseIf IsWord(t(i)) AndAlso t(p).Equals("as", Ic) AndAlso Not ValueWords.Contains(t(i)) AndAlso Not InCast(t, p) Then
+                ElseIf IsWord(t(i)) AndAlso t(p).Equals("as", Ic) AndAlso Not ValueWords.Contains(t(i)) Then
                     t(i) = AliasName(t, i, t(i))
                 End If
             Next
@@ -160,11 +158,10 @@ Namespace Global.System.Data.OleDb
 
         Private Function SqlType(s As String) As String
             Select Case Regex.Replace(s.ToLowerInvariant(), "\s", "")
-                Case "nvarchar(max)", "varchar(max)", "ntext" : Return "text"
+                Case "nvarchar(max)" : Return "text"
                 Case "nvarchar" : Return "varchar"
-                Case "nchar" : Return "char"
-                Case "datetime", "datetime2", "smalldatetime" : Return "timestamp"
-                Case "bit", "tinyint" : Return "smallint"
+                Case "datetime" : Return "timestamp"
+                Case "bit" : Return "smallint"
                 Case "money" : Return "numeric(19,4)"
             End Select
             Return Regex.Replace(s, "^nvarchar", "varchar", RegexOptions.IgnoreCase)
@@ -174,15 +171,6 @@ Namespace Global.System.Data.OleDb
         Private Function AliasName(t As List(Of String), i As Integer, name As String) As String
             Dim used = Enumerable.Range(0, t.Count).Any(Function(k) k <> i AndAlso t(k).Equals(name, Ic))
             Return If(used AndAlso Regex.IsMatch(name, "^[A-Za-z_]\w*$"), name, """" & name.Replace("""", """""") & """")
-        End Function
-
-        Private Function InCast(t As List(Of String), i As Integer) As Boolean
-            Dim depth = 0
-            For k = i - 1 To 0 Step -1
-                depth += If(t(k) = ")", 1, If(t(k) = "(", -1, 0))
-                If depth < 0 Then Return Prev(t, k) >= 0 AndAlso t(Prev(t, k)).Equals("cast", Ic)
-            Next
-            Return False
         End Function
 
         Private Function IsWord(s As String) As Boolean

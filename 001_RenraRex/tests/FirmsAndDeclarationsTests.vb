@@ -84,15 +84,20 @@ Partial Public Class ProgramTests
                         Assert.EndsWith("|-1", stored())
 
                         ' A new firm's box ticked as a click does: the cell's content click, then the edit ends as the grid loses focus.
+                        ' The list's first row, a firm with an e-mail and a phone that nobody ticks, stays as it was.
+                        MainSql("insert into Firmy (frm_akronim, frm_nip, frm_status, frm_mail_glowny, frm_tel_glowny) values ('T7-Nowa-Inna', '7770000008', 0, 'inna@example.test', '500300400')")
                         MainSql("insert into Firmy (frm_akronim, frm_nip, frm_status) values ('T7-Nowa', '7770000009', 0)")
                         k.chkNotActive.Checked = False
+                        Assert.True(k.txtKontrahent.Focus())
                         k.txtKontrahent.Text = "T7-Nowa"
                         Assert.Equal(0, ClosingMessages(AddressOf f.ShowFirmList))
-                        k.dgvListaFirm.CurrentCell = FirmRows(f)(0).Cells(0)
-                        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(k.dgvListaFirm, {New DataGridViewCellEventArgs(0, 0)})
+                        Assert.Equal("T7-Nowa-Inna", FirmRows(f)(0).Cells(4).Value)
+                        k.dgvListaFirm.CurrentCell = FirmRows(f)(1).Cells(0)
+                        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(k.dgvListaFirm, {New DataGridViewCellEventArgs(0, 1)})
                         k.dgvListaFirm.EndEdit()
                         Assert.Equal(0, ClickClosingMessages(k.Guna2Button2))
                         Assert.Equal("1", MainSql("select frm_status from Firmy where frm_akronim = 'T7-Nowa'").ToString())
+                        Assert.Equal("0", MainSql("select frm_status from Firmy where frm_akronim = 'T7-Nowa-Inna'").ToString())
                     End Sub)
     End Sub
 

@@ -220,6 +220,23 @@ Namespace Guna.UI2.WinForms
             If CurrentCell IsNot Nothing AndAlso CurrentCell.ColumnIndex <> CurrentCellAddress.X Then CurrentCell = Nothing
         End Sub
 
+        ' Mono begins an EditOnEnter edit whenever a cell becomes current, also while a list loads with the
+        ' focus elsewhere. As on Windows, a cell that becomes current begins an edit only in a focused grid.
+        Private settingCurrentCell As Boolean
+
+        Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+            settingCurrentCell = True
+            Try
+                Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Finally
+                settingCurrentCell = False
+            End Try
+        End Function
+
+        Public Overrides Function BeginEdit(selectAll As Boolean) As Boolean
+            Return Not (settingCurrentCell AndAlso Not ContainsFocus) AndAlso MyBase.BeginEdit(selectAll)
+        End Function
+
         ' As on Windows, a check box cell that the user ticks or unticks holds its column's TrueValue or
         ' FalseValue: Mono's edit commits a Boolean, replaced here while the cell is still in edit mode.
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)

@@ -223,7 +223,7 @@ Public Class AddDeklaracjaManual
             Form1.Deklaracje21.change_filter()
 
         Catch ex As Exception
-
+            MsgBox("Wystąpił błąd: " & ex.Message)
         End Try
     End Sub
 End Class

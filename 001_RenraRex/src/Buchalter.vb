@@ -9,6 +9,8 @@ Public Class Buchalter
     End Sub
 
     Private Sub btnDeleteBuchalter_Click(sender As Object, e As EventArgs) Handles btnDeleteBuchalter.Click
+        ' No selected row means no id to remove.
+        If dgvListaBazBuchalter.CurrentRow Is Nothing Then Exit Sub
         Dim sql As String
         ' Marks the server and its linked firms with status -100 instead of deleting rows.
         sql = "update SQLServers

@@ -152,13 +152,16 @@ Partial Public Class Form1
                         End If
 
                         ' Each Insert GT declaration is identified by its source id together with
-                        ' dek_erpid = 3. If a row already exists, it is skipped.
+                        ' dek_erpid = 3 and the firm, since every firm has a database of its own.
+                        ' If a row already exists, it is skipped.
                         sql3 = "select dek_id_deklaracja, dek_typ, dek_kwota1 from Deklaracje
                                 where dek_erpid = 3
-                                and dek_id_deklaracja = ?"
+                                and dek_id_deklaracja = ?
+                                and dek_frmid = ?"
 
                         Command3 = New OleDbCommand(sql3, conn)
                         Command3.Parameters.AddWithValue("@dek_id_deklaracja", reader2(0))
+                        Command3.Parameters.AddWithValue("@dek_frmid", reader1(5))
                         reader3 = Command3.ExecuteReader()
                         If (Not reader3.HasRows) Then
 
@@ -290,6 +293,7 @@ Partial Public Class Form1
                         command4.Parameters.AddWithValue("@dek_kwota3", reader2(4))
                         command4.ExecuteNonQuery()
                     End If
+                    res.Close()
                 End If
 
 

@@ -30,7 +30,10 @@ Partial Public Class Form1
                 ListaFiltr.Add(chk.Tag.ToString())
             Next
 
-            If ListaFiltr.Count = 1 Then
+            ' With no box ticked the list holds NULL, which matches no status.
+            If ListaFiltr.Count = 0 Then
+                filtr = "NULL"
+            ElseIf ListaFiltr.Count = 1 Then
                 filtr = ListaFiltr(0)
             Else
                 filtr = String.Join(",", ListaFiltr)
@@ -255,14 +258,16 @@ Partial Public Class Form1
                         Dim sql3 As String
                         ' This skips declarations already copied, so rerunning the import does not
                         ' duplicate them. dek_erpid keeps RAKS ids apart from Optima ids that have
-                        ' the same number.
+                        ' the same number, and dek_frmid those of other firms' databases.
                         sql3 = "select dek_id_deklaracja, dek_typ, dek_kwota1 from Deklaracje                                
                                 where dek_erpid = 5
-                                and dek_id_deklaracja = " & ds(0).ToString
+                                and dek_id_deklaracja = " & ds(0).ToString & "
+                                and dek_frmid = ?"
 
 
                         Dim cmd3 As OleDbCommand
                         cmd3 = New OleDbCommand(sql3, conn)
+                        cmd3.Parameters.AddWithValue("@dek_frmid", rdr_firmy(5))
                         Dim rdr3 As OleDbDataReader
                         rdr3 = cmd3.ExecuteReader()
 
@@ -287,10 +292,10 @@ Partial Public Class Form1
                                 cmd2 = New OleDbCommand(sql2, conn)
                                 ' The positional order here must be typ, nazpdm, nrrach, matching
                                 ' the "?" marks. "VAT-7" is stored as "VAT7", the same name the
-                                ' Optima import writes.
+                                ' Optima import writes. RAKS gives no bank account number.
                                 cmd2.Parameters.AddWithValue("@typ", ds(2).ToString.Replace("-", ""))
                                 cmd2.Parameters.AddWithValue("@nazpdm", "Deklaracja " & ds(2).ToString.Replace("-", ""))
-                                cmd2.Parameters.AddWithValue("@nrrach", ds(3).ToString)
+                                cmd2.Parameters.AddWithValue("@nrrach", "")
                                 cmd2.ExecuteNonQuery()
 
                             End If
@@ -428,8 +433,7 @@ Partial Public Class Form1
 
                 Dim sql_ust As String
                 ' This is read again for each firm. A value of "1" raises the threshold to 121 so
-                ' code 120 (DRA) is imported. With no setting row, the previous value stays, which
-                ' is 0 for the first firm, and then nothing passes.
+                ' code 120 (DRA) is imported. With no setting row, the threshold is 120, as for "0".
                 sql_ust = "select ust_wartosc from ustawienia where ust_typ = 501"
 
                 Dim cmd_ust As OleDbCommand
@@ -443,8 +447,10 @@ Partial Public Class Form1
                     Else
                         Typ_Deklaracji = 120
                     End If
-
+                Else
+                    Typ_Deklaracji = 120
                 End If
+                rdr_ust.Close()
 
 
                 If ds.HasRows() = False Then
@@ -475,11 +481,13 @@ Partial Public Class Form1
                             Dim sql3 As String
                             sql3 = "select dek_id_deklaracja, dek_typ, dek_kwota1 from Deklaracje
                                 where dek_erpid = 1                                
-                                and dek_id_deklaracja = " & ds(0).ToString
+                                and dek_id_deklaracja = " & ds(0).ToString & "
+                                and dek_frmid = ?"
 
 
                             Dim cmd3 As OleDbCommand
                             cmd3 = New OleDbCommand(sql3, conn)
+                            cmd3.Parameters.AddWithValue("@dek_frmid", rdr_firmy(5))
                             Dim rdr3 As OleDbDataReader
                             rdr3 = cmd3.ExecuteReader()
 

@@ -234,6 +234,7 @@ Partial Public Class Form1
                 ' and linked.
                 If bgwFindNewDeklaracje.CancellationPending Then
                     bgwFindNewDeklaracje.ReportProgress(100)
+                    dataReader1.Close()
                     Exit Sub
                 End If
                 bgwFindNewDeklaracje.ReportProgress(35)
@@ -593,12 +594,14 @@ Partial Public Class Form1
                         dataReaderFound.Read()
                         Dim sqlUpdate As String
 
-                        ' The update touches every Firmy row with this NIP, linked or not.
+                        ' The update touches only the Firmy rows with this NIP that are not linked
+                        ' yet.
                         sqlUpdate = "update  Firmy
                         set frm_id_erp_bazy_konf = ?, 
                         frm_typ_erp = 'BUCHALTER',
                         frm_baza_erp_nazwa = ? 
-                        where frm_nip = ?"
+                        where frm_nip = ?
+                        and frm_baza_erp_nazwa is null"
                         Dim commandUpdate = New OleDbCommand(sqlUpdate, conn)
                         commandUpdate.Parameters.AddWithValue("?", idSQL)
                         commandUpdate.Parameters.AddWithValue("?", katalog)
@@ -618,6 +621,7 @@ Partial Public Class Form1
                         commandNew.Parameters.AddWithValue("?", idSQL)
                         commandNew.ExecuteNonQuery()
                     End If
+                    dataReaderFound.Close()
 
                 End If
 
@@ -626,6 +630,7 @@ Partial Public Class Form1
 
             Loop
         End If
+        dataReaderMax.Close()
 
         connMSQL.Close()
 

@@ -22,23 +22,27 @@ Partial Public Class Form1
 
             Dim my_temp_sql_ins As String
             Dim my_temp_sql_upd As String
-            ' Takes rows that have frm_id_platnik_w_bazie set but no frm_baza_erp_nazwa yet. Their
-            ' tax numbers decide whether a Firebird company is inserted or updated.
-            Dim sql_select_akt_zgody As String = "select frm_nip from [GeniuszZUAPodatki].dbo.Firmy
+            ' Takes rows that have frm_id_platnik_w_bazie set but no frm_baza_erp_nazwa yet, whose tax
+            ' numbers decide whether a Firebird company is inserted or updated, and rows already
+            ' linked to an ERP database, whose companies are neither inserted nor updated again.
+            Dim sql_select_akt_zgody As String = "select frm_nip, frm_baza_erp_nazwa from [GeniuszZUAPodatki].dbo.Firmy
                 where frm_id_platnik_w_bazie  is not null
-				and frm_baza_erp_nazwa is null"
+				or frm_baza_erp_nazwa is not null"
             Dim cmd_select_akt_zgody As New OleDbCommand(sql_select_akt_zgody, conn)
             Dim dtrec_select_akt_zgody As OleDbDataReader = cmd_select_akt_zgody.ExecuteReader()
             ' The list starts with '0' so the IN / NOT IN list is never empty, because an empty IN
             ' () is a syntax error. Example: rows 123 and O'K give '0', '123', 'O''K'. Doubling
             ' the quote keeps a value from ending the literal early.
             Dim my_nip_zgody As String = "'0'"
+            Dim my_nip_powiazane As String = "'0'"
 
             If dtrec_select_akt_zgody.HasRows Then
                 While dtrec_select_akt_zgody.Read()
-                    my_nip_zgody = my_nip_zgody + ", '" & Replace(Convert.ToString(dtrec_select_akt_zgody.Item(0)), "'", "''") & "'"
+                    Dim my_nip As String = ", '" & Replace(Convert.ToString(dtrec_select_akt_zgody.Item(0)), "'", "''") & "'"
+                    If IsDBNull(dtrec_select_akt_zgody.Item(1)) Then my_nip_zgody &= my_nip Else my_nip_powiazane &= my_nip
                 End While
             End If
+            dtrec_select_akt_zgody.Close()
 
             'Conf baz sql
             Dim sqlconf_dt As OleDbDataReader
@@ -71,7 +75,7 @@ Partial Public Class Form1
                 ' are taken.
                 my_temp_sql_select = "SELECT SHORTNAME, SHORTNAME, taxid, id, number FROM ad_firms
                         WHERE DB_EXISTS =1
-                        and taxid not in  (" + my_nip_zgody + ")"
+                        and replace(taxid, '-', '') not in  (" + my_nip_zgody + ", " + my_nip_powiazane + ")"
                 cmd_temp_select = New FbCommand(my_temp_sql_select, sqlserver_conn)
                 my_dt_sqlserver = cmd_temp_select.ExecuteReader()
 
@@ -100,7 +104,7 @@ Partial Public Class Form1
 
                 my_temp_sql_select = "SELECT SHORTNAME, SHORTNAME, taxid, id, number FROM ad_firms
                         WHERE DB_EXISTS =1
-                        and taxid  in  (" + my_nip_zgody + ")"
+                        and replace(taxid, '-', '')  in  (" + my_nip_zgody + ")"
                 cmd_temp_select = New FbCommand(my_temp_sql_select, sqlserver_conn)
                 my_dt_sqlserver = cmd_temp_select.ExecuteReader()
 
@@ -112,17 +116,19 @@ Partial Public Class Form1
                         set frm_id_erp_bazy_konf = ?, 
                         frm_typ_erp = 'RAKS',
                         frm_baza_erp_nazwa = ?  
-                        where frm_nip = ?"
+                        where frm_nip = ?
+                        and frm_baza_erp_nazwa is null"
                         Dim my_sqlsrvDB_select7_comm_update = New OleDbCommand(my_temp_sql_upd, conn)
                         my_sqlsrvDB_select7_comm_update.Parameters.AddWithValue("@frm_id_erp_bazy_konf", sqlconf_id)
                         my_sqlsrvDB_select7_comm_update.Parameters.AddWithValue("@frm_baza_erp_nazwa", sqlconf_dt.Item(2) & "\RAKS3000.fdb")
-                        my_sqlsrvDB_select7_comm_update.Parameters.AddWithValue("@frm_nip", Convert.ToString(my_dt_sqlserver(2)))
+                        my_sqlsrvDB_select7_comm_update.Parameters.AddWithValue("@frm_nip", Replace(CStr(my_dt_sqlserver(2)), "-", ""))
                         Dim my_sqlsrvDB_select7_dt_update As Integer = my_sqlsrvDB_select7_comm_update.ExecuteNonQuery()
                     End While
                 End If
 
                 sqlserver_conn.Close()
             End If
+            sqlconf_dt.Close()
         Catch ex As Exception
             ' No transaction is used, so rows inserted or updated before an error stay in Firmy.
             MsgBox("Wystąpił błąd po dodaniu: " + ex.Message)
@@ -138,20 +144,23 @@ Partial Public Class Form1
 
             Dim my_temp_sql_ins As String
             Dim my_temp_sql_upd As String
-            Dim sql_select_akt_zgody As String = "select frm_nip from [GeniuszZUAPodatki].dbo.Firmy
+            Dim sql_select_akt_zgody As String = "select frm_nip, frm_baza_erp_nazwa from [GeniuszZUAPodatki].dbo.Firmy
                 where frm_id_platnik_w_bazie  is not null
-				and frm_baza_erp_nazwa is null"
+				or frm_baza_erp_nazwa is not null"
             Dim cmd_select_akt_zgody As New OleDbCommand(sql_select_akt_zgody, conn)
             Dim dtrec_select_akt_zgody As OleDbDataReader = cmd_select_akt_zgody.ExecuteReader()
             ' The list starts with '0' so the IN / NOT IN lists in the script below are never
             ' empty. Quotes inside a value are doubled, as in add_RAKS_list.
             Dim my_nip_zgody As String = "'0'"
+            Dim my_nip_powiazane As String = "'0'"
 
             If dtrec_select_akt_zgody.HasRows Then
                 While dtrec_select_akt_zgody.Read()
-                    my_nip_zgody = my_nip_zgody + ", '" & Replace(Convert.ToString(dtrec_select_akt_zgody.Item(0)), "'", "''") & "'"
+                    Dim my_nip As String = ", '" & Replace(Convert.ToString(dtrec_select_akt_zgody.Item(0)), "'", "''") & "'"
+                    If IsDBNull(dtrec_select_akt_zgody.Item(1)) Then my_nip_zgody &= my_nip Else my_nip_powiazane &= my_nip
                 End While
             End If
+            dtrec_select_akt_zgody.Close()
 
             'Conf baz sql
             Dim sqlconf_dt As OleDbDataReader
@@ -251,7 +260,7 @@ Partial Public Class Form1
                         Select DatabaseName, DatabaseName, DatabaseNIP, DatabaseERP from #TempDatabases 
                         where DatabaseERP<>'NIEROZPOZNANY' 
                         and DatabaseERP <>'Płatnik'
-                        and databaseNIP not in  (" + my_nip_zgody + ")"
+                        and databaseNIP not in  (" + my_nip_zgody + ", " + my_nip_powiazane + ")"
                 Dim cmd_temp_select_new As OleDbCommand = New OleDbCommand(my_temp_sql_select, sqlserver_conn)
                 Dim my_dt_sqlserver_new As OleDbDataReader = cmd_temp_select_new.ExecuteReader()
 
@@ -364,7 +373,8 @@ Partial Public Class Form1
                         set frm_id_erp_bazy_konf = ?, 
                         frm_typ_erp = ?,
                         frm_baza_erp_nazwa = ? 
-                        where frm_nip = ?"
+                        where frm_nip = ?
+                        and frm_baza_erp_nazwa is null"
                         Dim my_sqlsrvDB_select7_comm_update = New OleDbCommand(my_temp_sql_upd, conn)
                         my_sqlsrvDB_select7_comm_update.Parameters.AddWithValue("@frm_id_erp_bazy_konf", sqlconf_id)
                         my_sqlsrvDB_select7_comm_update.Parameters.AddWithValue("@frm_typ_erp", Convert.ToString(my_dt_sqlserver_old(3)))
@@ -375,6 +385,7 @@ Partial Public Class Form1
                 End If
                 sqlserver_conn.Close()
             End If
+            sqlconf_dt.Close()
         Catch ex As Exception
             ' Each insert and update commits on its own, so work done before a failure is kept.
             MsgBox("Wystąpił błąd po dodaniu: " + ex.Message)
@@ -383,12 +394,14 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' A worker exception is only stored in e.Error. Rethrowing here raises it on the UI thread
-    ''' instead of letting the failure pass unseen.
+    ''' instead of letting the failure pass unseen. A pass cancelled while the bell was switched on
+    ''' again starts the worker again.
     ''' </summary>
     Private Sub bgwFindNewDeklaracje_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwFindNewDeklaracje.RunWorkerCompleted
         If Not e.Error Is Nothing Then
             Throw New Exception("Błąd", e.Error)
         End If
+        If e.Cancelled AndAlso btnBell.Checked Then bgwFindNewDeklaracje.RunWorkerAsync()
     End Sub
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
         If Updater.IsUpdateAvailable Then

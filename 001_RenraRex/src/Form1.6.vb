@@ -62,6 +62,7 @@ Partial Public Class Form1
                 ' logged first.
                 If bgwFindNewDeklaracje.CancellationPending Then
                     bgwFindNewDeklaracje.ReportProgress(100)
+                    reader3.Close()
                     Exit Function
                 End If
 
@@ -75,25 +76,28 @@ Partial Public Class Form1
                 ' send SMS 
                 Dim link As String = "https://api.smsapi.pl/sms.do?"
                 link = link + "from=" + sms_api_id
-                link = link + "&to=" + reader3(8).ToString
+                link = link + "&to=" + Uri.EscapeDataString(reader3(8).ToString)
                 link = link + "&message=" + Uri.EscapeDataString(sms_text)
-                link = link + "&format=json&test=1"
+                link = link + "&format=json"
 
-                Dim jsonContent As String
+                Dim jsonContent As String = ""
                 Dim client As New HttpClient()
                 Dim request = New HttpRequestMessage(HttpMethod.Get, link)
                 request.Headers.Add("Authorization", "Bearer " & sms_api_token)
 
-                Dim response = Await client.SendAsync(request)
-                ' A non-success status throws here, before anything is logged for this
-                ' declaration.
-                response.EnsureSuccessStatusCode()
-                jsonContent = Await response.Content.ReadAsStringAsync()
+                Try
+                    Dim response = Await client.SendAsync(request)
+                    ' A non-success status throws here, before anything is logged for this
+                    ' declaration.
+                    response.EnsureSuccessStatusCode()
+                    jsonContent = Await response.Content.ReadAsStringAsync()
+                Catch ex As HttpRequestException
+                End Try
 
 
-                ' A reply whose characters 3 to 7 read "count" counts as sent. Any other reply
-                ' writes nothing, so the declaration keeps a null dek_SMS_id and is picked up
-                ' again on the next run.
+                ' A reply whose characters 3 to 7 read "count" counts as sent. Any other reply,
+                ' or a failed request, writes nothing, so the declaration keeps a null dek_SMS_id
+                ' and is picked up again on the next run.
                 If Mid(jsonContent, 3, 5) = "count" Then
                     ' write Powiadomienia
                     sql = "insert into Powiadomienia

@@ -103,7 +103,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Background loop that collects new declarations and sends reminders. It works only while
     ''' Ustawienia type 201 holds this hostName. Type 201 is the single slot that keeps notification
-    ''' sending to one workstation at a time. Unchecking chkEmail ends the loop.
+    ''' sending to one workstation at a time. Unchecking both chkEmail and chkSMS ends the loop.
     ''' </summary>
     Private Sub bgwFindNewDeklaracje_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bgwFindNewDeklaracje.DoWork
         ' Pause between passes, in minutes, from Ustawienia type 401. It falls back to 120 when
@@ -121,6 +121,7 @@ Partial Public Class Form1
         Else
             sleeptime = 120
         End If
+        reader.Close()
 
 
         ' Cancellation is checked after every step, so CancelAsync takes effect only between
@@ -130,7 +131,7 @@ Partial Public Class Form1
                 e.Cancel = True
                 Exit While
             Else
-                If CheckSystemControl1.chkEmail.Checked = True Then
+                If CheckSystemControl1.chkEmail.Checked = True Or CheckSystemControl1.chkSMS.Checked = True Then
                     Dim sqlstr7 = "select ust_wartosc from Ustawienia
                     where ust_typ = 201"
                     Dim cmd7 As New OleDbCommand(sqlstr7, conn)
@@ -139,9 +140,14 @@ Partial Public Class Form1
                     reader7 = cmd7.ExecuteReader
                     If reader7.HasRows Then
                         reader7.Read()
+                        Dim stanowisko As String = reader7(0).ToString
+                        reader7.Close()
                         ' Any other value, including "_", skips this pass entirely. Nothing is
-                        ' collected or sent here while another workstation owns sending.
-                        If reader7(0).ToString = hostName Then
+                        ' collected or sent here while another workstation owns sending, and the
+                        ' owner is read again a second later.
+                        If stanowisko <> hostName Then
+                            Threading.Thread.Sleep(1000)
+                        Else
 
                             ' ReportProgress values mark stages: 10 Płatnik, 20 Optima and the
                             ' other ERP imports, 30 e-mail, 40 SMS, 90 waiting, 100 cancelled.
@@ -205,8 +211,9 @@ Partial Public Class Form1
 
                             ' Sending comes after every import, so declarations stored in this
                             ' pass get their reminders in the same pass.
+                            ' Each channel sends only when it is configured.
                             bgwFindNewDeklaracje.ReportProgress(30)
-                            Send_email_deklaracja()
+                            If CheckSystemControl1.chkEmail.Checked = True Then Send_email_deklaracja()
                             Threading.Thread.Sleep(1000)
                             If bgwFindNewDeklaracje.CancellationPending Then
                                 bgwFindNewDeklaracje.ReportProgress(100)
@@ -215,7 +222,7 @@ Partial Public Class Form1
                             End If
 
                             bgwFindNewDeklaracje.ReportProgress(40)
-                            send_SMS_deklaracja().Wait()
+                            If CheckSystemControl1.chkSMS.Checked = True Then send_SMS_deklaracja().Wait()
                             Threading.Thread.Sleep(1000)
                             If bgwFindNewDeklaracje.CancellationPending Then
                                 bgwFindNewDeklaracje.ReportProgress(100)
@@ -264,18 +271,22 @@ Partial Public Class Form1
 
         Else
 
-
+            ' The worker may be running commands on the shared conn, so these run on a connection
+            ' of their own.
+            Dim bellConn As New OleDbConnection(My.Settings.BazaGlownaConnectionString)
             Try
+                bellConn.Open()
                 If btnBell.Checked = True Then
                     Dim sqlstr = "select ust_wartosc from Ustawienia
                     where ust_typ = 201"
-                    Dim cmd As New OleDbCommand(sqlstr, conn)
+                    Dim cmd As New OleDbCommand(sqlstr, bellConn)
                     Dim reader As OleDbDataReader
                     reader = cmd.ExecuteReader
 
                     If reader.HasRows Then
                         reader.Read()
                         Dim comptowyslij As String = reader(0).ToString
+                        reader.Close()
 
 
                         ' "_" means no workstation owns sending. The user is asked only when a
@@ -296,7 +307,7 @@ Partial Public Class Form1
                     Dim sqlstr2 = "update Ustawienia
                     set ust_wartosc = ?
                     where ust_typ=201"
-                    Dim cmd2 As New OleDbCommand(sqlstr2, conn)
+                    Dim cmd2 As New OleDbCommand(sqlstr2, bellConn)
                     ' Records this workstation as the owner. A Nothing hostName is stored as an
                     ' empty string.
                     cmd2.Parameters.AddWithValue("@ust_wartosc", If(hostName, ""))
@@ -306,7 +317,7 @@ Partial Public Class Form1
                     btnBell.Image = My.Resources.bell512red
 
                     ' RunWorkerAsync on a busy BackgroundWorker throws, so it is started only when
-                    ' idle.
+                    ' idle. A worker still finishing a cancelled pass starts again when it completes.
                     If bgwFindNewDeklaracje.IsBusy <> True Then
                         bgwFindNewDeklaracje.RunWorkerAsync()
                     End If
@@ -324,13 +335,15 @@ Partial Public Class Form1
                         Dim sqlstr2 = "update Ustawienia
                     set ust_wartosc = '_'
                     where ust_typ=201"
-                        Dim cmd2 As New OleDbCommand(sqlstr2, conn)
+                        Dim cmd2 As New OleDbCommand(sqlstr2, bellConn)
                         cmd2.ExecuteNonQuery()
 
                     End If
                 End If
             Catch ex As Exception
                 MsgBox("Wystąpił błąd: " + ex.Message)
+            Finally
+                bellConn.Close()
             End Try
 
         End If
@@ -418,13 +431,15 @@ Partial Public Class Form1
                             kwota = reader(5).ToString
                         End If
 
-                        ' A row with the same source id and dek_erpid 4 means the declaration is
-                        ' already stored, so it is not inserted again.
+                        ' A row of this firm with the same source id and dek_erpid 4 means the
+                        ' declaration is already stored, so it is not inserted again.
                         Dim sqlstr2 = "select dek_id_deklaracja, dek_typ, dek_kwota1 from Deklaracje
                                 where dek_erpid = 4
-                                and dek_id_deklaracja = ?"
+                                and dek_id_deklaracja = ?
+                                and dek_frmid = ?"
                         Dim cmd2 As New OleDbCommand(sqlstr2, conn)
                         cmd2.Parameters.AddWithValue("@dek_id_deklaracja", reader(0))
+                        cmd2.Parameters.AddWithValue("@dek_frmid", reader0(5))
                         Dim reader2 As OleDbDataReader
 
                         reader2 = cmd2.ExecuteReader
@@ -581,9 +596,11 @@ Partial Public Class Form1
                         ' Same duplicate test as the Enova import, but keyed on dek_erpid 3.
                         Dim sqlstr2 = "select dek_id_deklaracja, dek_typ, dek_kwota1 from Deklaracje
                                 where dek_erpid = 3
-                                and dek_id_deklaracja = ?"
+                                and dek_id_deklaracja = ?
+                                and dek_frmid = ?"
                         Dim cmd2 As New OleDbCommand(sqlstr2, conn)
                         cmd2.Parameters.AddWithValue("@dek_id_deklaracja", reader(0))
+                        cmd2.Parameters.AddWithValue("@dek_frmid", reader0(5))
                         Dim reader2 As OleDbDataReader
 
                         reader2 = cmd2.ExecuteReader

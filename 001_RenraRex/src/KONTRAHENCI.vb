@@ -8,8 +8,8 @@ Public Class KONTRAHENCI
 
     Private Sub dgvListaFirm_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dgvListaFirm.CellEndEdit
         ' Typing in the e-mail (9) or phone (10) cell ticks the selection flag in column 0, so
-        ' that row is included in the next save.
-        If dgvListaFirm.CurrentRow.Cells(9).Value.ToString <> "" Or dgvListaFirm.CurrentRow.Cells(10).Value.ToString <> "" Then
+        ' that row is included in the next save. An edit of any other column leaves the flag.
+        If (e.ColumnIndex = 9 Or e.ColumnIndex = 10) And (dgvListaFirm.CurrentRow.Cells(9).Value.ToString <> "" Or dgvListaFirm.CurrentRow.Cells(10).Value.ToString <> "") Then
             dgvListaFirm.CurrentRow.Cells(0).Value = 1
         End If
 
@@ -177,6 +177,7 @@ Public Class KONTRAHENCI
                     Kontrahenci_edit1.txtPlatnikBazaNazwa.Items.Add(dataReader(0).ToString)
                 End While
             End If
+            dataReader.Close()
             ' Set after the list is filled, so the stored name appears even if it is not among the
             ' loaded items.
             Kontrahenci_edit1.txtPlatnikBazaNazwa.Text = dgvListaFirm.CurrentRow.Cells(16).Value.ToString
@@ -191,6 +192,7 @@ Public Class KONTRAHENCI
             ' For the "RĘCZNY" ERP type the server list is not queried and all ERP fields show
             ' "RĘCZNY".
             If Kontrahenci_edit1.txtTypBazyERP.Text = "RĘCZNY" Then
+                Kontrahenci_edit1.txtNazwaSerweraERP.Items.Clear()
                 Kontrahenci_edit1.txtNazwaSerweraERP.Items.Add("RĘCZNY")
                 Kontrahenci_edit1.txtNazwaSerweraERP.Text = "RĘCZNY"
                 Kontrahenci_edit1.txtBazaERPNazwa.Text = "RĘCZNY"
@@ -209,6 +211,7 @@ Public Class KONTRAHENCI
                         Kontrahenci_edit1.txtNazwaSerweraERP.Items.Add(dataReaderERP(0).ToString)
                     End While
                 End If
+                dataReaderERP.Close()
                 Kontrahenci_edit1.txtNazwaSerweraERP.Text = dgvListaFirm.CurrentRow.Cells(20).Value.ToString
                 Kontrahenci_edit1.txtBazaERPNazwa.Text = dgvListaFirm.CurrentRow.Cells(8).Value.ToString
 
@@ -273,11 +276,14 @@ Public Class KONTRAHENCI
                 ' Column 17 holds the id of the payroll record currently linked to this client.
                 SqlCmdPLATNIK2.Parameters.AddWithValue("@id", dgvListaFirm.CurrentRow.Cells(17).Value.ToString)
                 Dim dataReaderPLATNIK2 As OleDb.OleDbDataReader = SqlCmdPLATNIK2.ExecuteReader()
-                dataReaderPLATNIK2.Read()
-                Kontrahenci_edit1.txtBazaPlatnik.Text = dataReaderPLATNIK2(0).ToString
+                ' With no linked payroll record the name stays empty.
+                If dataReaderPLATNIK2.Read() Then
+                    Kontrahenci_edit1.txtBazaPlatnik.Text = dataReaderPLATNIK2(0).ToString
+                End If
 
                 connPLATNIK.Close()
             End If
+            dataReaderConn.Close()
         End If
 
     End Sub
@@ -292,14 +298,17 @@ Public Class KONTRAHENCI
         Dim dataReader As OleDb.OleDbDataReader = SqlCmd1.ExecuteReader()
         dataReader.Read()
         Kontrahenci_edit1.lblIDBazaPlatnik.Text = dataReader(0)
+        dataReader.Close()
     End Sub
 
     Private Sub btnAddKontrahent_Click(sender As Object, e As EventArgs) Handles btnAddKontrahent.Click
 
         Kontrahenci_add1.Visible = True
 
+        Kontrahenci_add1.txtNazwaSerweraERP.Items.Clear()
         Kontrahenci_add1.txtNazwaSerweraERP.Items.Add("RĘCZNY")
         Kontrahenci_add1.txtNazwaSerweraERP.Text = "RĘCZNY"
+        Kontrahenci_add1.txtTypBazyERP.Items.Clear()
         Kontrahenci_add1.txtTypBazyERP.Items.Add("RĘCZNY")
         Kontrahenci_add1.txtTypBazyERP.Text = "RĘCZNY"
         Kontrahenci_add1.txtBazaERPNazwa.Text = "RĘCZNY"

@@ -161,8 +161,10 @@ Public Class KSEF
             Dim parameters As New List(Of Object) From {invoice.Header.InvoiceReferenceNumber, invoice.Header.KsefReferenceNumber, CStr(invoice.Header.InvoiceGroup), invoice.Xml}
 
             Dim deserializatedFaktura = XmlParser.Parse(Of XsdModels.Fa2.Faktura)(invoice.Xml)
+            ' An invoice that can't be read is not saved; the others still are.
             If (Not deserializatedFaktura.IsSuccess) Then
                 MessageBox.Show(deserializatedFaktura.ErrorMessage, "Błąd", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Continue For
             End If
 
             Dim dateAddNew As String = deserializatedFaktura.Value.Naglowek.DataWytworzeniaFa.ToLocalTime()
@@ -233,21 +235,27 @@ Public Class KSEF
             Try
 
                 ' The insert runs on its own STA thread. Join makes the invoices save one at a
-                ' time, in order.
+                ' time, in order. A failed insert is handed back to be logged here.
+                Dim saveError As Exception = Nothing
                 Dim saveThread As New Threading.Thread(Sub()
-                                                           Dim command As OleDbCommand
-                                                           command = New OleDbCommand(query, Form1.conn)
-                                                           For Each value In parameters
-                                                               command.Parameters.AddWithValue("?", If(value, ""))
-                                                           Next
-                                                           command.ExecuteNonQuery()
+                                                           Try
+                                                               Dim command As OleDbCommand
+                                                               command = New OleDbCommand(query, Form1.conn)
+                                                               For Each value In parameters
+                                                                   command.Parameters.AddWithValue("?", If(value, ""))
+                                                               Next
+                                                               command.ExecuteNonQuery()
+                                                           Catch ex As Exception
+                                                               saveError = ex
+                                                           End Try
                                                        End Sub)
                 saveThread.SetApartmentState(Threading.ApartmentState.STA)
                 saveThread.Start()
                 saveThread.Join()
+                If saveError IsNot Nothing Then Throw saveError
 
             Catch ex As Exception
-
+                LogSafe($"Nie udało się zapisać faktury {invoice.Header.KsefReferenceNumber}: {ex.Message}")
             End Try
 
         Next

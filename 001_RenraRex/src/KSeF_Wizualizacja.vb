@@ -52,7 +52,7 @@ Public Class KSeF_Wizualizacja
             inv_xml, inv_kod_waluty, inv_date_delivery, inv_due_date, inv_account_nr,inv_payment_info, inv_description, inv_paid, inv_sent_to_accounting from Invoices
             where inv_type in (" & FakturyFiltr & ")
             and inv_kontrahent_name like ?
-            and inv_date_issue between '" & uxDateFromField.Value & "' AND '" & uxDateToField.Value & "'
+            and inv_date_issue between ? AND ?
             order by 8"
 
 
@@ -60,6 +60,8 @@ Public Class KSeF_Wizualizacja
         ' OLE DB binds ? placeholders by position, not by name, so the order of AddWithValue calls
         ' must match the order of ? in the query.
         cmd.Parameters.AddWithValue("@name", "%" & txtKontrahentName.Text & "%")
+        cmd.Parameters.AddWithValue("@from", uxDateFromField.Value)
+        cmd.Parameters.AddWithValue("@to", uxDateToField.Value)
         Dim adapter = New OleDbDataAdapter()
 
         Dim results = New DataTable()
@@ -334,8 +336,9 @@ Public Class KSeF_Wizualizacja
 
     Private Sub UpdateTaxOfficeInJpk()
         Dim result As Global.Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2.DefinicjeTypy.TKodUS
-        ' KodUrzedu is set only when a JPK exists and the office name parses as a TKodUS member.
-        If _jpk IsNot Nothing AndAlso [Enum].TryParse("URZĄD SKARBOWY W SOCHACZEWIE", result) Then
+        ' KodUrzedu is set only when a JPK exists and the office (URZĄD SKARBOWY W SOCHACZEWIE)
+        ' parses as a TKodUS member.
+        If _jpk IsNot Nothing AndAlso [Enum].TryParse("Item1428", result) Then
             _jpk.Naglowek.KodUrzedu = 1428
         End If
     End Sub

@@ -58,10 +58,11 @@ Public Class Kontrahenci_edit
             Form1.Kontrahenci1.dgvListaFirm.CurrentRow.Cells(15).Value = txtTypBazyPlatnik.Text
             Form1.Kontrahenci1.dgvListaFirm.CurrentRow.Cells(16).Value = txtPlatnikBazaNazwa.Text
         Catch ex As Exception
-            MsgBox("Wystąpił błąd. Sprawdź czy poprawnie wypełniłeś wszystkie pola")
+            ' The form stays open, so the fields can be corrected and saved again.
+            MsgBox("Wystąpił błąd. Sprawdź czy poprawnie wypełniłeś wszystkie pola: " & ex.Message)
+            Exit Sub
         End Try
 
-        ' This runs after both success and failure.
         Me.Hide()
     End Sub
 

@@ -8,9 +8,11 @@ Public Class MainMessagesSentList
     Private Sub dgvListaPowiadomienia_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvListaPowiadomienia.CellContentClick
 
         Dim grid As DataGridView = CType(sender, DataGridView)
-        ' GetTempFileName creates an empty .tmp file; this name is turned into .html, e.g.
-        ' tmp5F3.tmp.html becomes tmp5F3.html.
-        Dim tplikhtml As String = Replace(System.IO.Path.GetTempFileName + ".html", ".tmp", "", 1, -1, vbBinaryCompare)
+        ' GetTempFileName creates an empty .tmp file, deleted again at once; this name is turned
+        ' into .html, e.g. tmp5F3.tmp.html becomes tmp5F3.html.
+        Dim tplik As String = System.IO.Path.GetTempFileName
+        System.IO.File.Delete(tplik)
+        Dim tplikhtml As String = Replace(tplik + ".html", ".tmp", "", 1, -1, vbBinaryCompare)
 
 
         ' Header clicks arrive with row index -1.

@@ -14,6 +14,8 @@ Public Class RAKS
     End Sub
 
     Private Sub btnDeleteBuchalter_Click(sender As Object, e As EventArgs) Handles btnDeleteBuchalter.Click
+        ' No selected row means no id to remove.
+        If dgvListaBazRAKS.CurrentRow Is Nothing Then Exit Sub
         ' Nothing is removed: the server gets status -100, and its linked companies are marked
         ' -100 and lose their ERP link fields.
         Dim delete_query As String = "update SQLServers

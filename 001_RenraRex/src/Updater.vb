@@ -36,7 +36,7 @@ Module Updater
 
         Args &= Paths.ApplicationExecutablePath
         Args &= Chr(34)
-        Args &= " /product-name=" & Chr(34) & "RenraRex" & Chr(34) & " /autoupdate /installer-update "
+        Args &= " /product-name=" & Chr(34) & "RenraRex" & Chr(34) & " /autoupdate " & If(InstallerUpdate, "/installer-update ", "")
         Args &= " /product-id=" & 1004
         Args &= " /api-url=https://licensing.vendor.example/"
         Args &= " /hwid=" & Form1.HWID

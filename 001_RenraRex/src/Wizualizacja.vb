@@ -74,6 +74,7 @@ Public Class Wizualizacja
             End Try
 
         End If
+        Reader.Close()
         cmd.Dispose()
 
     End Sub

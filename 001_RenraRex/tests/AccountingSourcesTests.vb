@@ -149,8 +149,12 @@ Partial Public Class ProgramTests
                       Assert.Equal(0, ClickClosingMessages(f.DbOptima1.Guna2Button5))
                       Assert.True(f.CheckSystemControl1.chkSQL.Checked)
                       Dim id = MainRows("select max(sqls_id) from SQLServers where sqls_typ = 'SQL' and sqls_nazwa = 'localhost'")(0)
-                      Assert.Equal({$"8140000001|erp14optima|0|Comarch ERP Optima|{id}|erp14optima", $"8140000002|erp14insert|0|Insert GT|{id}|erp14insert",
-                                    $"8140000003|Enova z Płatnika|1|Soneta Enova|{id}|erp14enova"}, MainRows(Firms8 & "81400000%' order by 1"))
+                      Dim linked = {$"8140000001|erp14optima|0|Comarch ERP Optima|{id}|erp14optima", $"8140000002|erp14insert|0|Insert GT|{id}|erp14insert",
+                                    $"8140000003|Enova z Płatnika|1|Soneta Enova|{id}|erp14enova"}
+                      Assert.Equal(linked, MainRows(Firms8 & "81400000%' order by 1"))
+                      ' The same server added again links no firm a second time.
+                      Assert.Equal(0, ClickClosingMessages(f.DbOptima1.Guna2Button5))
+                      Assert.Equal(linked, MainRows(Firms8 & "81400000%' order by 1"))
 
                       Remove8(f.DbOptima1.dgvListaBazKonfSQL, id, f.DbOptima1.Guna2Button2)
                       Assert.Equal({"8140000001|erp14optima|-100|||", "8140000002|erp14insert|-100|||", "8140000003|Enova z Płatnika|-100|||"},
@@ -170,15 +174,17 @@ Partial Public Class ProgramTests
         WriteDbf(IO.Path.Combine(root, "Firma2", "b5pawl.dbf"), {"SKN C 20", "NIP C 13"}, {"DRUGA ŁÓDŹ", "8120000002"})
         WithForm1(Sub(f)
                       MainSql("delete from Firmy where frm_nip like '81200000%'; insert into Firmy (frm_akronim, frm_nip, frm_status) values ('Pierwsza z ręki', '8120000001', 1)")
+                      ' The same NIP already linked to another ERP database keeps its link.
+                      MainSql("insert into Firmy (frm_akronim, frm_nip, frm_status, frm_typ_erp, frm_baza_erp_nazwa) values ('Pierwsza w RAKS', '8120000001', 1, 'RAKS', 'inna.fdb')")
                       OpenAccountingScreen(f, f.AccountingDatabases1.btnBuchalter)
                       f.Buchalter1.txtDataSourceBuch.Text = root
                       Assert.Equal(0, ClickClosingMessages(f.Buchalter1.btnSaveBuchalter))
                       Dim id = MainRows("select max(sqls_id) from SQLServers where sqls_typ = 'BUCHALTER'")(0)
-                      Assert.Equal({$"8120000001|Pierwsza z ręki|1|BUCHALTER|{id}|{root}\FIRMA1", $"8120000002|DRUGA ŁÓDŹ|0|BUCHALTER|{id}|{root}\firma2"},
+                      Assert.Equal({"8120000001|Pierwsza w RAKS|1|RAKS||inna.fdb", $"8120000001|Pierwsza z ręki|1|BUCHALTER|{id}|{root}\FIRMA1", $"8120000002|DRUGA ŁÓDŹ|0|BUCHALTER|{id}|{root}\firma2"},
                                    MainRows(Firms8 & "81200000%' order by 1"))
 
                       Remove8(f.Buchalter1.dgvListaBazBuchalter, id, f.Buchalter1.btnDeleteBuchalter)
-                      Assert.Equal({"-100", "-100"}, MainRows("select frm_status from Firmy where frm_nip like '81200000%'"))
+                      Assert.Equal({"-100", "-100"}, MainRows("select frm_status from Firmy where frm_nip like '81200000%' and frm_akronim <> 'Pierwsza w RAKS'"))
                   End Sub)
     End Sub
 
@@ -196,11 +202,17 @@ Partial Public Class ProgramTests
                       f.Raks1.txtDataSourceRAKS.Text = folder
                       Assert.Equal(0, ClickClosingMessages(f.Raks1.btnSaveRAKS))
                       Dim id = MainRows("select max(sqls_id) from SQLServers where sqls_typ = 'RAKS'")(0)
-                      Assert.Equal({$"8130000001|Jeden z Płatnika|1|RAKS|{id}|{folder}\RAKS3000.fdb", $"8130000002|RAKS DWA|0|RAKS|{id}|{folder}\RAKS3000.fdb"},
-                                   MainRows(Firms8 & "81300000%' order by 1"))
+                      Dim linked = {$"8130000001|Jeden z Płatnika|1|RAKS|{id}|{folder}\RAKS3000.fdb", $"8130000002|RAKS DWA|0|RAKS|{id}|{folder}\RAKS3000.fdb"}
+                      Assert.Equal(linked, MainRows(Firms8 & "81300000%' order by 1"))
+                      ' The same database added again links no firm a second time.
+                      Assert.Equal(0, ClickClosingMessages(f.Raks1.btnSaveRAKS))
+                      Assert.Equal(linked, MainRows(Firms8 & "81300000%' order by 1"))
 
                       Remove8(f.Raks1.dgvListaBazRAKS, id, f.Raks1.btnDeleteBuchalter)
                       Assert.Equal({"-100", "-100"}, MainRows("select frm_status from Firmy where frm_nip like '81300000%'"))
+                      ' With no row selected there is nothing to remove.
+                      f.Raks1.dgvListaBazRAKS.CurrentCell = Nothing
+                      Assert.Equal(0, ClickClosingMessages(f.Raks1.btnDeleteBuchalter))
                   End Sub)
     End Sub
 End Class

@@ -70,6 +70,12 @@ Partial Public Class ProgramTests
                         k.dgvListaFirm.EditingControl.Text = "gamma@example.test"
                         k.dgvListaFirm.EndEdit()
                         Assert.Equal("1", row.Cells(0).Value.ToString())
+                        ' Unticking the box of a row that has an e-mail leaves it unticked.
+                        k.dgvListaFirm.CurrentCell = row.Cells(0)
+                        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(k.dgvListaFirm, {New DataGridViewCellEventArgs(0, 0)})
+                        k.dgvListaFirm.EndEdit()
+                        Assert.Equal("0", row.Cells(0).Value.ToString())
+                        row.Cells(0).Value = 1
                         row.Cells(10).Value = "500100200"
                         row.Cells(11).Value = "TEST"
                         row.Cells(12).Value = "tok-7"
@@ -132,6 +138,14 @@ Partial Public Class ProgramTests
                         ed.txtEmail.Text = "delta@example.test"
                         Assert.Equal(0, ClickClosingMessages(ed.btnZapisz))
                         Assert.Equal("delta@example.test|5|T7-Serwer", MainSql("select frm_mail_glowny + '|' + convert(varchar, frm_id_platnik_w_bazie) + '|' + sqls_nazwa from Firmy, SQLServers where frm_id_erp_bazy_konf = sqls_id and frm_akronim = 'T7-Delta'"))
+
+                        ' A payer id that the Płatnik database doesn't hold still opens the panel.
+                        MainSql("update Firmy set frm_id_platnik_w_bazie = 9 where frm_akronim = 'T7-Delta'")
+                        Assert.Equal(0, ClosingMessages(AddressOf f.ShowFirmList))
+                        f.Kontrahenci1.dgvListaFirm.CurrentCell = FirmRows(f)(0).Cells(4)
+                        Assert.Equal(0, ClickClosingMessages(f.Kontrahenci1.btnEditKontrahent))
+                        Assert.True(ed.Visible)
+                        Assert.Equal(2, ed.txtBazaPlatnik.Items.Count)
                         MainSql("delete from BazyPlatnik where pl_nazwa = 'T7-Płatnik'")
                         MainSql("delete from SQLServers where sqls_nazwa = 'T7-Serwer'")
                     End Sub)
@@ -151,6 +165,11 @@ Partial Public Class ProgramTests
                         Assert.Equal(1, ClickClosingMessages(a.btnZapisz))
                         a.txtFirma.SelectedItem = a.txtFirma.Items.Cast(Of DictionaryEntry)().Single(Function(x) x.Key = "T7-Epsilon")
                         Assert.Equal(1, ClickClosingMessages(a.btnZapisz))
+                        ' An amount whose box is unticked leaves nothing to save, and that is said.
+                        a.chkVAT.Checked = False
+                        a.txtVATkwota.Text = "1"
+                        Assert.Equal(1, ClickClosingMessages(a.btnZapisz))
+                        a.chkVAT.Checked = True
                         a.txtVATkwota.Text = "123,45"
                         Assert.Equal(0, ClickClosingMessages(a.btnZapisz))
                         Assert.False(a.Visible)

@@ -55,8 +55,10 @@ Partial Public Class ProgramTests
     <Fact>
     Public Sub KsefDownload_TwoFirmsAndAWrongToken_StoresEachInvoiceOnce_PaidAsItsOwn_AndLogsTheError()
         UseMainDatabase()
-        ' Firm A's paid sale is saved before its unpaid one, which has only a due date.
+        ' Firm A's paid sale is saved before its unpaid one, which has only a due date. Its invoice
+        ' with a payment date that can't be read is shown as an error and not saved.
         Dim xmls As New Dictionary(Of String, String) From {
+            {"PKT/0", KsefXml("6610000001", "6610000091", "PKT/0", LastMonth.AddDays(5), "<Platnosc><DataZaplaty>zla-data</DataZaplaty></Platnosc>")},
             {"PKT/1", KsefXml("6610000001", "6610000091", "PKT/1", LastMonth.AddDays(9), "<Platnosc><Zaplacono>1</Zaplacono><DataZaplaty>" & LastMonth.AddDays(9).ToString("yyyy-MM-dd") & "</DataZaplaty></Platnosc>")},
             {"PKT/2", KsefXml("6610000092", "6610000002", "PKT/2", LastMonth.AddDays(20), "")},
             {"PKT/3", KsefXml("6610000001", "6610000091", "PKT/3", LastMonth.AddDays(15), "<Platnosc><TerminPlatnosci><Termin>" & LastMonth.AddDays(29).ToString("yyyy-MM-dd") & "</Termin></TerminPlatnosci></Platnosc>")}}
@@ -87,7 +89,7 @@ Partial Public Class ProgramTests
                       f.btnKSeF_download.PerformClick()
                       Threading.SynchronizationContext.SetSynchronizationContext(New WindowContext With {.Window = f})
                       f.Ksef1.btnStart.PerformClick()
-                      Assert.Equal(0, PumpUntil(Function() f.Ksef1.uxLogField.Text.Contains("Koniec.")))
+                      Assert.Equal(1, PumpUntil(Function() f.Ksef1.uxLogField.Text.Contains("Koniec.")))
                       Assert.Contains("Wystąpił błąd dla firmy: PKT Firma C", f.Ksef1.uxLogField.Text)
                       Assert.Contains("21301", f.Ksef1.uxLogField.Text)
                   End Sub)

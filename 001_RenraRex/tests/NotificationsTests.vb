@@ -127,6 +127,8 @@ Partial Public Class ProgramTests
                    Dim optima = T9Firm("T9-Optima", "Comarch ERP Optima", "t9optima", serwer)
                    Dim insert = T9Firm("T9-InsertGT", "Insert GT", "t9insert", serwer)
                    Dim enova = T9Firm("T9-Enova", "Soneta Enova", "t9enova", serwer)
+                   ' Firms of the same ERP hold declarations with the same ids (here in one database).
+                   Dim drugie = {T9Firm("T9-Optima2", "Comarch ERP Optima", "t9optima", serwer), T9Firm("T9-InsertGT2", "Insert GT", "t9insert", serwer), T9Firm("T9-Enova2", "Soneta Enova", "t9enova", serwer)}
                    For i = 1 To 2
                        f.get_new_deklaracje_Optima()
                        f.get_new_deklaracje_JPKV7_InsertGT()
@@ -139,6 +141,7 @@ Partial Public Class ProgramTests
                                  $"PIT5|9300003|{Rm}|{termin}20|22 1010 0000 0000 0000 0000 0002|150.00|0.00|0.00|3|"}, T9Imported(insert))
                    Assert.Equal({$"VAT7|9400001|{Rm}|{termin}25|33 1010 0000 0000 0000 0000 0003|77.50|||4|",
                                  $"PIT4|9400002|{Rm}|{termin}20||0.00|||4|"}, T9Imported(enova))
+                   Assert.Equal({T9Imported(optima), T9Imported(insert), T9Imported(enova)}, drugie.Select(AddressOf T9Imported))
                End Sub)
     End Sub
 
@@ -161,7 +164,9 @@ Partial Public Class ProgramTests
         WithT9(Sub(f)
                    MainSql("delete from Deklaracje where dek_erpid = 5 and dek_id_deklaracja between 9500001 and 9500004")
                    Dim buchalter = T9Firm("T9-Buchalter", "BUCHALTER", folder, T9Server("BUCHALTER", folder, "Provider=Microsoft.Jet.OLEDB.4.0; Extended Properties=dBASE IV; Data Source=" & folder & "; "))
-                   Dim raksFirm = T9Firm("T9-Raks", "RAKS", raks & "\RAKS3000.fdb", T9Server("RAKS", raks, raksConn))
+                   Dim raksServer = T9Server("RAKS", raks, raksConn)
+                   Dim raksFirm = T9Firm("T9-Raks", "RAKS", raks & "\RAKS3000.fdb", raksServer)
+                   Dim raksFirm2 = T9Firm("T9-Raks2", "RAKS", raks & "\RAKS3000.fdb", raksServer)
                    For i = 1 To 2
                        f.get_new_deklaracje_BUCHALTER()
                        f.get_new_deklaracje_RAKS()
@@ -169,7 +174,8 @@ Partial Public Class ProgramTests
                    Dim termin = Now.ToString("yyyy-MM-")
                    Assert.Equal({$"PIT5|0|{Rm}|{termin}20||300.00|0.00|0.00|2|T9K1", $"PIT5L|0|{Rm}|{termin}20||200.00|0.00|0.00|2|T9K1",
                                  $"PPE|0|{Rm}|{termin}20||40.00|0.00|0.00|2|T9K1", $"VAT7|0|{Rm}|{termin}25||1000.00|50.00|30.00|2|"}, T9Imported(buchalter))
-                   Assert.Equal({$"VAT7|9500001|{Rm}|{termin}25|700|700.00|0.00|0.00|5|", $"PIT4R|9500002|{Rm}|{termin}20|80|80.00|0.00|0.00|5|"}, T9Imported(raksFirm))
+                   Assert.Equal({$"VAT7|9500001|{Rm}|{termin}25||700.00|0.00|0.00|5|", $"PIT4R|9500002|{Rm}|{termin}20||80.00|0.00|0.00|5|"}, T9Imported(raksFirm))
+                   Assert.Equal(T9Imported(raksFirm), T9Imported(raksFirm2))
                End Sub)
     End Sub
 
@@ -189,6 +195,7 @@ Partial Public Class ProgramTests
                        where ust_typ between 101 and 106 or ust_typ between 301 and 303 or ust_typ = 201")
                    Dim firm = T9Unsent()
                    f.CheckSystemControl1.chkEmail.Checked = True
+                   f.CheckSystemControl1.chkSMS.Checked = True
                    f.CheckSystemControl1.chkLicencja.Checked = True
                    ' The worker reports to the thread pool here (the test's window has a thread of its own).
                    Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
@@ -204,6 +211,20 @@ Partial Public Class ProgramTests
                    End While
                    Assert.All({10, 20, 30, 35, 40, 45}, Sub(x) Assert.Contains(x, stages))
                    Assert.Equal(2, MainSql("select count(*) from Deklaracje where dek_frmid = ? and dek_email_id > 0 and dek_SMS_id > 0", firm))
+
+                   ' Switched off and on again while the pass is still ending, with only the SMS gateway
+                   ' set up: the worker starts again and texts the new declarations.
+                   f.CheckSystemControl1.chkEmail.Checked = False
+                   Dim firm2 = T9Unsent()
+                   Dim stagesBefore = stages.Count
+                   f.btnBell.PerformClick()
+                   f.btnBell.PerformClick()
+                   Assert.True(f.btnBell.Checked)
+                   until = Now.AddSeconds(60)
+                   While Not stages.Skip(stagesBefore).Contains(90) AndAlso Now < until
+                       Application.DoEvents()
+                   End While
+                   Assert.Equal(2, MainSql("select count(*) from Deklaracje where dek_frmid = ? and dek_email_id is null and dek_SMS_id > 0", firm2))
                    f.btnBell.PerformClick()
                    until = Now.AddSeconds(10)
                    While f.bgwFindNewDeklaracje.IsBusy AndAlso Now < until
@@ -243,16 +264,25 @@ Partial Public Class ProgramTests
                    Dim firm = T9Unsent()
                    ' Its awaits go on as in the sending loop's worker thread, which has no synchronization context.
                    Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
-                   Dim sending = f.send_SMS_deklaracja()
-                   While Not sending.IsCompleted
-                       Application.DoEvents()
-                   End While
-                   sending.Wait()
+                   Dim send = Sub()
+                                  Dim sending = f.send_SMS_deklaracja()
+                                  While Not sending.IsCompleted
+                                      Application.DoEvents()
+                                  End While
+                                  sending.Wait()
+                              End Sub
+                   ' A gateway that refuses the token texts nothing and logs nothing; the next run sends.
+                   MainSql("update Ustawienia set ust_wartosc = 'zly-token' where ust_typ = 301")
+                   send()
+                   Assert.Equal(0, MainSql("select count(*) from Deklaracje where dek_frmid = ? and dek_SMS_id is not null", firm))
+                   MainSql("update Ustawienia set ust_wartosc = 'token-testowy-123' where ust_typ = 301")
+                   send()
                    Assert.Equal({"SMS - Deklaracja ZUS - 102026|T9-Wysylka: Deklaracja ZUS 102026 812.50 do 2026-11-15|2", "SMS - Deklaracja VAT7 - 102026|T9-Wysylka: Deklaracja VAT7 102026 20.00 do 2026-11-25|2"},
                                 MainRows("select concat(p.pow_tytul, '|', p.pow_tresc, '|', p.pow_sposob_wysylki) from Deklaracje d join Powiadomienia p on p.pow_id = d.dek_SMS_id
                                     where d.dek_frmid = ? and p.pow_id_deklaracja = d.dek_id order by d.dek_id", firm))
                    Dim log = IO.File.ReadLines(StubsData & "smsapi/messages.jsonl").Reverse().Take(2).ToArray()
                    Assert.All(log, Sub(m) Assert.Contains("""number"":""48600900900"",", m))
+                   Assert.All(log, Sub(m) Assert.Contains("""test"":false", m))
                    Assert.Single(log, Function(m) m.Contains("""message"":""T9-Wysylka: Deklaracja VAT7 102026 20.00 do 2026-11-25"""))
                End Sub)
     End Sub

@@ -1,4 +1,9 @@
 using System;
+using System.IO;
+using System.Linq;
+using System.Text;
+using System.Xml.Serialization;
+using Ksef.Invoices.Parsers.Serialization;
 using Ksef.Invoices.Parsers.XsdModels.Fa2;
 using Xunit;
 
@@ -35,6 +40,26 @@ namespace Ksef.Invoices.Parsers.Tests
             Assert.Null(result.Value.Fa.Platnosc.DataZaplaty);
             Assert.Null(result.Value.Fa.Platnosc.TerminPlatnosci);
             Assert.Null(result.Value.Fa.Platnosc.RachunekBankowy);
+        }
+
+        [Fact]
+        public void SameRootNameInAnotherNamespaceGetsItsOwnSerializer()
+        {
+            CachingXmlSerializerFactory.Create<Faktura>(new XmlRootAttribute("Faktura") { Namespace = "http://crd.gov.pl/wzor/2023/06/29/12648/" });
+            var other = CachingXmlSerializerFactory.Create<Faktura>(new XmlRootAttribute("Faktura") { Namespace = "urn:other" });
+
+            Assert.NotNull(other.Deserialize(new StringReader("<Faktura xmlns=\"urn:other\"/>")));
+        }
+
+        [Fact]
+        public void DeserializeWithACentralEuropeanEncodingKeepsTheText()
+        {
+            var deserialize = typeof(XmlParser).Assembly.GetType("Ksef.Invoices.Parsers.Serialization.SerializationExtensions")
+                .GetMethods().Single(m => m.Name == "Deserialize" && m.GetParameters().Length == 2).MakeGenericMethod(typeof(Faktura));
+
+            var f = (Faktura)deserialize.Invoke(null, new object[] { TestInvoices.Fa2(nazwa: "Zakład Łódź"), Encoding.GetEncoding(1250) });
+
+            Assert.Equal("Zakład Łódź", f.Podmiot1.DaneIdentyfikacyjne.Nazwa);
         }
 
         [Theory]

@@ -7,6 +7,7 @@ using Microsoft.Extensions.DependencyInjection;
 using Microsoft.Extensions.Logging;
 using Microsoft.Extensions.Logging.Abstractions;
 using System;
+using System.Diagnostics;
 using System.IO;
 using System.Linq;
 using System.Threading;
@@ -58,6 +59,32 @@ namespace Ksef.Invoices.Services.Tests
 
             Assert.Equal(2, again.Value.Count);
             Assert.Same(session, store.GetStoredSession(Options(Token).ToSessionStoreKey()).Value);
+        }
+
+        [Fact]
+        public async Task DownloadWithConfiguredOptionsDoesNotPauseOnAStoredSession()
+        {
+            var options = Options(Token);
+            var downloader = new ServiceCollection()
+                .AddSingleton<ILogger<IKsefInvoicesDownloader>>(NullLogger<IKsefInvoicesDownloader>.Instance)
+                .AddKsefInvoicesServices()
+                .Configure<KsefOptions>(o =>
+                {
+                    o.BaseApiUrl = options.BaseApiUrl;
+                    o.AuthIdentifierType = options.AuthIdentifierType;
+                    o.AuthIdentifierValue = options.AuthIdentifierValue;
+                    o.AuthToken = options.AuthToken;
+                    o.PublicCertificateFilePath = options.PublicCertificateFilePath;
+                })
+                .BuildServiceProvider().GetRequiredService<IKsefInvoicesDownloader>();
+            Assert.True((await downloader.DownloadInvoices(March)).IsSuccess);
+
+            var watch = Stopwatch.StartNew();
+            var again = await downloader.DownloadInvoices(March);
+
+            // Every request reuses the stored session; a 1.5 s pause after any of them would show.
+            Assert.Equal(2, again.Value.Count);
+            Assert.True(watch.Elapsed < TimeSpan.FromSeconds(1.5), $"took {watch.Elapsed}");
         }
 
         [Fact]

@@ -25,7 +25,7 @@ namespace Ksef.Invoices.Parsers.Serialization
                 throw new ArgumentNullException(nameof(root));
             }
 
-            var cacheKey = string.Format(CultureInfo.InvariantCulture, "{0}:{1}", type, root.ElementName);
+            var cacheKey = string.Format(CultureInfo.InvariantCulture, "{0}:{1}:{2}", type, root.ElementName, root.Namespace);
             return Cache.GetOrAdd(cacheKey, _ => new XmlSerializer(type, root));
         }
 

@@ -49,8 +49,10 @@ namespace Ksef.Invoices.Parsers.Serialization
 
         public static TModel Deserialize<TModel>(this string xml, Encoding encoding, string rootElement, string rootNamespace)
         {
+            // GenerateStreamFromString writes UTF-8, so the stream is read back as UTF-8 whatever
+            // encoding is given.
             using (var stream = GenerateStreamFromString(xml))
-            using (var reader = XmlReader.Create(new StreamReader(stream, encoding, false)))
+            using (var reader = XmlReader.Create(new StreamReader(stream, Encoding.UTF8, false)))
             {
                 // A blank root element keeps the type's own root mapping; otherwise the root is
                 // overridden, and its namespace may be null.

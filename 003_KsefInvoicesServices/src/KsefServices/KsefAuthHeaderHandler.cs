@@ -97,9 +97,9 @@ namespace Ksef.Invoices.Services.KsefServices
 			// A stored session is reused; otherwise a new one is opened, stored, and followed by a
 			// 1.5 second pause before use.
 			return await _sessionStore.GetStoredSession(_options.CurrentValue.ToSessionStoreKey())
-											.Compensate((err) => InitNewSession(_options.CurrentValue, cancellationToken))
-											.Tap(_sessionStore.StoreSession)
-											.Tap(() => Task.Delay(1500))
+											.Compensate((err) => InitNewSession(_options.CurrentValue, cancellationToken)
+												.Tap(_sessionStore.StoreSession)
+												.Tap(() => Task.Delay(1500)))
 											.TapError(() => _authorisationFailed = true);
 		}
 

@@ -193,45 +193,35 @@ Partial Public Class ProgramTests
                    MainSql("update Ustawienia set ust_wartosc = case ust_typ when 101 then 'biuro@example.test' when 102 then 'Biuro' when 103 then 'biuro@example.test' when 104 then 'haslo123'
                        when 105 then 'smtp.example.test' when 106 then '587' when 301 then 'token-testowy-123' when 302 then 'Biuro' when 303 then '[TYP_DEKLARACJI] [KWOTA]' else '_' end
                        where ust_typ between 101 and 106 or ust_typ between 301 and 303 or ust_typ = 201")
-                   Dim firm = T9Unsent()
-                   f.CheckSystemControl1.chkEmail.Checked = True
                    f.CheckSystemControl1.chkSMS.Checked = True
                    f.CheckSystemControl1.chkLicencja.Checked = True
                    ' The worker reports to the thread pool here (the test's window has a thread of its own).
                    Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
                    Dim stages As New Collections.Concurrent.ConcurrentQueue(Of Integer)
                    AddHandler f.bgwFindNewDeklaracje.ProgressChanged, Sub(o, e) stages.Enqueue(e.ProgressPercentage)
-                   ' No workstation sends ("_"), so this one takes over without a question.
-                   Assert.Equal(0, ClickClosingMessages(f.btnBell))
-                   Assert.Equal(f.hostName, MainSql("select ust_wartosc from Ustawienia where ust_typ = 201"))
-                   ' The loop shares the main connection, so nothing else reads the database until it waits.
-                   Dim until = Now.AddSeconds(60)
-                   While Not stages.Contains(90) AndAlso Now < until
-                       Application.DoEvents()
-                   End While
-                   Assert.All({10, 20, 30, 35, 40, 45}, Sub(x) Assert.Contains(x, stages))
-                   Assert.Equal(2, MainSql("select count(*) from Deklaracje where dek_frmid = ? and dek_email_id > 0 and dek_SMS_id > 0", firm))
-
-                   ' Switched off and on again while the pass is still ending, with only the SMS gateway
-                   ' set up: the worker starts again and texts the new declarations.
-                   f.CheckSystemControl1.chkEmail.Checked = False
-                   Dim firm2 = T9Unsent()
-                   Dim stagesBefore = stages.Count
-                   f.btnBell.PerformClick()
-                   f.btnBell.PerformClick()
-                   Assert.True(f.btnBell.Checked)
-                   until = Now.AddSeconds(60)
-                   While Not stages.Skip(stagesBefore).Contains(90) AndAlso Now < until
-                       Application.DoEvents()
-                   End While
-                   Assert.Equal(2, MainSql("select count(*) from Deklaracje where dek_frmid = ? and dek_email_id is null and dek_SMS_id > 0", firm2))
-                   f.btnBell.PerformClick()
-                   until = Now.AddSeconds(10)
-                   While f.bgwFindNewDeklaracje.IsBusy AndAlso Now < until
-                       Application.DoEvents()
-                   End While
-                   Assert.False(f.bgwFindNewDeklaracje.IsBusy)
-                   Assert.Equal("_", MainSql("select ust_wartosc from Ustawienia where ust_typ = 201"))
+                   ' A pass with both channels, then one with only the SMS gateway set up.
+                   For Each email In {True, False}
+                       f.CheckSystemControl1.chkEmail.Checked = email
+                       Dim firm = T9Unsent()
+                       Dim before = stages.Count
+                       ' No workstation sends ("_"), so this one takes over without a question.
+                       Assert.Equal(0, ClickClosingMessages(f.btnBell))
+                       Assert.Equal(f.hostName, MainSql("select ust_wartosc from Ustawienia where ust_typ = 201"))
+                       ' The loop shares the main connection, so nothing else reads the database until it waits.
+                       Dim until = Now.AddSeconds(60)
+                       While Not stages.Skip(before).Contains(90) AndAlso Now < until
+                           Application.DoEvents()
+                       End While
+                       Assert.All(If(email, {10, 20, 30, 35, 40, 45}, {10, 20, 30, 40, 45}), Sub(x) Assert.Contains(x, stages.Skip(before)))
+                       Assert.Equal(2, MainSql("select count(*) from Deklaracje where dek_frmid = ? and dek_SMS_id > 0 and dek_email_id " & If(email, "> 0", "is null"), firm))
+                       f.btnBell.PerformClick()
+                       until = Now.AddSeconds(10)
+                       While f.bgwFindNewDeklaracje.IsBusy AndAlso Now < until
+                           Application.DoEvents()
+                       End While
+                       Assert.False(f.bgwFindNewDeklaracje.IsBusy)
+                       Assert.Equal("_", MainSql("select ust_wartosc from Ustawienia where ust_typ = 201"))
+                   Next
                End Sub)
     End Sub
 

@@ -441,7 +441,7 @@ Partial Public Class Form1
         btnStatus.Refresh()
     End Sub
 
-    Private Sub btnKSEF_Click(sender As Object, e As EventArgs) Handles btnKSEF_Wiz.Click
+    Private Sub btnKSEF_Wiz_Click(sender As Object, e As EventArgs) Handles btnKSEF_Wiz.Click
         ' Panel_drugi is hidden and Panel_fill shown, so the docked view fills the form.
         If CheckSystemControl1.chkBazaGlowna.Checked = True Then
             Panel_drugi.Visible = False
@@ -515,10 +515,6 @@ Partial Public Class Form1
         Catch ex As Exception
             MsgBox("Wystąpił błąd: " + ex.Message)
         End Try
-    End Sub
-
-    Private Sub btnStart_Click(sender As Object, e As EventArgs)
-
     End Sub
 
     'Form overrides dispose to clean up the component list.

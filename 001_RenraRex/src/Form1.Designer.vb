@@ -326,7 +326,6 @@ Partial Class Form1
         Me.btnStart.ShadowDecoration.CustomizableEdges = CustomizableEdges18
         Me.btnStart.Size = New System.Drawing.Size(120, 119)
         Me.btnStart.TabIndex = 1
-        AddHandler Me.btnStart.Click, AddressOf Me.btnStart_Click
         '
         'Panel_drugi
         '

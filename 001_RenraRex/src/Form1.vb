@@ -59,7 +59,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' The declarations view opens only once the main database is configured (chkBazaGlowna).
     ''' </summary>
-    Private Sub Guna2Button1_Click(sender As Object, e As EventArgs) Handles btnStart.Click
+    Private Sub btnStart_Click(sender As Object, e As EventArgs) Handles btnStart.Click
         If CheckSystemControl1.chkBazaGlowna.Checked = True Then
             Panel_drugi.Visible = False
             Panel_fill.Visible = True
@@ -77,7 +77,7 @@ Partial Public Class Form1
     ''' Hides the window completely rather than just minimising it. The balloon tip tells the user
     ''' that a double click on the tray icon restores it.
     ''' </summary>
-    Private Sub Guna2Button4_Click(sender As Object, e As EventArgs) Handles btnMinimiseToTray.Click
+    Private Sub btnMinimiseToTray_Click(sender As Object, e As EventArgs) Handles btnMinimiseToTray.Click
         Me.WindowState = FormWindowState.Minimized
         Me.Visible = False
         NotifyIcon1.Visible = True
@@ -85,14 +85,14 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Guna2Button5_Click(sender As Object, e As EventArgs) Handles btnWizardDatabase.Click
+    Private Sub btnWizardDatabase_Click(sender As Object, e As EventArgs) Handles btnWizardDatabase.Click
         Panel_drugi.Visible = True
         Panel_fill.Visible = True
         SystemDatabaseCreate1.Visible = True
         SystemDatabaseCreate1.Dock = DockStyle.Fill
         SystemDatabaseCreate1.BringToFront()
     End Sub
-    Private Sub Guna2Button5_Click_1(sender As Object, e As EventArgs) Handles btnWizardSMTP.Click
+    Private Sub btnWizardSMTP_Click(sender As Object, e As EventArgs) Handles btnWizardSMTP.Click
         Panel_drugi.Visible = True
         Panel_fill.Visible = True
         Ustawienia1.Visible = False
@@ -257,7 +257,7 @@ Partial Public Class Form1
     ''' Turns notification sending on or off. Prerequisites are checked in order: configuration,
     ''' then at least one channel (e-mail or SMS), then an active licence.
     ''' </summary>
-    Private Sub Guna2Button6_Click(sender As Object, e As EventArgs) Handles btnBell.Click
+    Private Sub btnBell_Click(sender As Object, e As EventArgs) Handles btnBell.Click
         If CheckSystemControl1.chkBazaGlowna.Checked = False Then
             btnBell.Checked = False
             MsgBox("Najpierw wykonaj konfigurację programu")

@@ -147,7 +147,7 @@ Public Class KONTRAHENCI
         End If
     End Sub
 
-    Private Sub Guna2Button3_Click(sender As Object, e As EventArgs) Handles btnEditKontrahent.Click
+    Private Sub btnEditKontrahent_Click(sender As Object, e As EventArgs) Handles btnEditKontrahent.Click
         ' Any failure while filling the panel, including when no row is current, hides the edit
         ' panel instead of showing it half filled.
         Try
@@ -230,7 +230,7 @@ Public Class KONTRAHENCI
 
     Private Sub dgvListaFirm_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvListaFirm.CellDoubleClick
         ' Double-clicking a cell opens the same edit panel as the edit button.
-        Guna2Button3_Click(Me, e)
+        btnEditKontrahent_Click(Me, e)
 
     End Sub
 

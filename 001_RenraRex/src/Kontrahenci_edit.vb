@@ -5,7 +5,7 @@ Public Class Kontrahenci_edit
         Me.Visible = False
     End Sub
 
-    Private Sub btnFiltruj_Click(sender As Object, e As EventArgs) Handles btnZapisz.Click
+    Private Sub btnZapisz_Click(sender As Object, e As EventArgs) Handles btnZapisz.Click
         Try
             Dim idplatnik As Integer
             ' The label's designer text means no payroll company was picked and is saved as 0. Any

@@ -38,7 +38,7 @@ Public Class MainMessagesSentList
 
     End Sub
 
-    Private Sub btnKonfiguracja_Click(sender As Object, e As EventArgs) Handles btnWebBrowserClose.Click
+    Private Sub btnWebBrowserClose_Click(sender As Object, e As EventArgs) Handles btnWebBrowserClose.Click
 
         WebView21.Visible = False
         btnWebBrowserClose.Visible = False

@@ -44,12 +44,12 @@ Partial Class CheckPlatnikDatabase
         Me.Guna2Separator1 = New Guna.UI2.WinForms.Guna2Separator()
         Me.lblInfoText = New System.Windows.Forms.Label()
         Me.Guna2Separator2 = New Guna.UI2.WinForms.Guna2Separator()
-        Me.dgvListaBazOptima = New Guna.UI2.WinForms.Guna2DataGridView()
+        Me.dgvListaBazPlatnik = New Guna.UI2.WinForms.Guna2DataGridView()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Guna2Button2 = New Guna.UI2.WinForms.Guna2Button()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.chkDoNotUsePlatnik = New Guna.UI2.WinForms.Guna2CustomCheckBox()
-        CType(Me.dgvListaBazOptima, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgvListaBazPlatnik, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'rbnAccess
@@ -255,19 +255,19 @@ Partial Class CheckPlatnikDatabase
         Me.Guna2Separator2.Size = New System.Drawing.Size(656, 25)
         Me.Guna2Separator2.TabIndex = 39
         '
-        'dgvListaBazOptima
+        'dgvListaBazPlatnik
         '
-        Me.dgvListaBazOptima.AllowDrop = True
-        Me.dgvListaBazOptima.AllowUserToAddRows = False
-        Me.dgvListaBazOptima.AllowUserToDeleteRows = False
-        Me.dgvListaBazOptima.AllowUserToResizeRows = False
+        Me.dgvListaBazPlatnik.AllowDrop = True
+        Me.dgvListaBazPlatnik.AllowUserToAddRows = False
+        Me.dgvListaBazPlatnik.AllowUserToDeleteRows = False
+        Me.dgvListaBazPlatnik.AllowUserToResizeRows = False
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         DataGridViewCellStyle1.ForeColor = System.Drawing.Color.Black
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Control
-        Me.dgvListaBazOptima.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
-        Me.dgvListaBazOptima.BackgroundColor = System.Drawing.SystemColors.ControlLight
-        Me.dgvListaBazOptima.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.dgvListaBazPlatnik.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.dgvListaBazPlatnik.BackgroundColor = System.Drawing.SystemColors.ControlLight
+        Me.dgvListaBazPlatnik.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.ControlLight
         DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
@@ -275,9 +275,9 @@ Partial Class CheckPlatnikDatabase
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.ControlLight
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.Color.Black
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.dgvListaBazOptima.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
-        Me.dgvListaBazOptima.ColumnHeadersHeight = 30
-        Me.dgvListaBazOptima.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+        Me.dgvListaBazPlatnik.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.dgvListaBazPlatnik.ColumnHeadersHeight = 30
+        Me.dgvListaBazPlatnik.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle3.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -285,39 +285,39 @@ Partial Class CheckPlatnikDatabase
         DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle3.SelectionForeColor = System.Drawing.Color.FromArgb(CType(CType(71, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(94, Byte), Integer))
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.dgvListaBazOptima.DefaultCellStyle = DataGridViewCellStyle3
-        Me.dgvListaBazOptima.GridColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.dgvListaBazOptima.Location = New System.Drawing.Point(141, 726)
-        Me.dgvListaBazOptima.Margin = New System.Windows.Forms.Padding(2)
-        Me.dgvListaBazOptima.Name = "dgvListaBazOptima"
-        Me.dgvListaBazOptima.ReadOnly = True
-        Me.dgvListaBazOptima.RowHeadersVisible = False
-        Me.dgvListaBazOptima.RowHeadersWidth = 82
-        Me.dgvListaBazOptima.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.SystemColors.ButtonShadow
-        Me.dgvListaBazOptima.RowTemplate.Height = 25
-        Me.dgvListaBazOptima.Size = New System.Drawing.Size(680, 309)
-        Me.dgvListaBazOptima.TabIndex = 40
-        Me.dgvListaBazOptima.ThemeStyle.AlternatingRowsStyle.BackColor = System.Drawing.Color.White
-        Me.dgvListaBazOptima.ThemeStyle.AlternatingRowsStyle.Font = Nothing
-        Me.dgvListaBazOptima.ThemeStyle.AlternatingRowsStyle.ForeColor = System.Drawing.Color.Empty
-        Me.dgvListaBazOptima.ThemeStyle.AlternatingRowsStyle.SelectionBackColor = System.Drawing.Color.Empty
-        Me.dgvListaBazOptima.ThemeStyle.AlternatingRowsStyle.SelectionForeColor = System.Drawing.Color.Empty
-        Me.dgvListaBazOptima.ThemeStyle.BackColor = System.Drawing.SystemColors.ControlLight
-        Me.dgvListaBazOptima.ThemeStyle.GridColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.dgvListaBazOptima.ThemeStyle.HeaderStyle.BackColor = System.Drawing.Color.FromArgb(CType(CType(100, Byte), Integer), CType(CType(88, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.dgvListaBazOptima.ThemeStyle.HeaderStyle.BorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
-        Me.dgvListaBazOptima.ThemeStyle.HeaderStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.dgvListaBazOptima.ThemeStyle.HeaderStyle.ForeColor = System.Drawing.Color.White
-        Me.dgvListaBazOptima.ThemeStyle.HeaderStyle.HeaightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.EnableResizing
-        Me.dgvListaBazOptima.ThemeStyle.HeaderStyle.Height = 30
-        Me.dgvListaBazOptima.ThemeStyle.ReadOnly = True
-        Me.dgvListaBazOptima.ThemeStyle.RowsStyle.BackColor = System.Drawing.Color.White
-        Me.dgvListaBazOptima.ThemeStyle.RowsStyle.BorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
-        Me.dgvListaBazOptima.ThemeStyle.RowsStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.dgvListaBazOptima.ThemeStyle.RowsStyle.ForeColor = System.Drawing.Color.FromArgb(CType(CType(71, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(94, Byte), Integer))
-        Me.dgvListaBazOptima.ThemeStyle.RowsStyle.Height = 25
-        Me.dgvListaBazOptima.ThemeStyle.RowsStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.dgvListaBazOptima.ThemeStyle.RowsStyle.SelectionForeColor = System.Drawing.Color.FromArgb(CType(CType(71, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(94, Byte), Integer))
+        Me.dgvListaBazPlatnik.DefaultCellStyle = DataGridViewCellStyle3
+        Me.dgvListaBazPlatnik.GridColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.dgvListaBazPlatnik.Location = New System.Drawing.Point(141, 726)
+        Me.dgvListaBazPlatnik.Margin = New System.Windows.Forms.Padding(2)
+        Me.dgvListaBazPlatnik.Name = "dgvListaBazPlatnik"
+        Me.dgvListaBazPlatnik.ReadOnly = True
+        Me.dgvListaBazPlatnik.RowHeadersVisible = False
+        Me.dgvListaBazPlatnik.RowHeadersWidth = 82
+        Me.dgvListaBazPlatnik.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.SystemColors.ButtonShadow
+        Me.dgvListaBazPlatnik.RowTemplate.Height = 25
+        Me.dgvListaBazPlatnik.Size = New System.Drawing.Size(680, 309)
+        Me.dgvListaBazPlatnik.TabIndex = 40
+        Me.dgvListaBazPlatnik.ThemeStyle.AlternatingRowsStyle.BackColor = System.Drawing.Color.White
+        Me.dgvListaBazPlatnik.ThemeStyle.AlternatingRowsStyle.Font = Nothing
+        Me.dgvListaBazPlatnik.ThemeStyle.AlternatingRowsStyle.ForeColor = System.Drawing.Color.Empty
+        Me.dgvListaBazPlatnik.ThemeStyle.AlternatingRowsStyle.SelectionBackColor = System.Drawing.Color.Empty
+        Me.dgvListaBazPlatnik.ThemeStyle.AlternatingRowsStyle.SelectionForeColor = System.Drawing.Color.Empty
+        Me.dgvListaBazPlatnik.ThemeStyle.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.dgvListaBazPlatnik.ThemeStyle.GridColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.dgvListaBazPlatnik.ThemeStyle.HeaderStyle.BackColor = System.Drawing.Color.FromArgb(CType(CType(100, Byte), Integer), CType(CType(88, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.dgvListaBazPlatnik.ThemeStyle.HeaderStyle.BorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
+        Me.dgvListaBazPlatnik.ThemeStyle.HeaderStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.dgvListaBazPlatnik.ThemeStyle.HeaderStyle.ForeColor = System.Drawing.Color.White
+        Me.dgvListaBazPlatnik.ThemeStyle.HeaderStyle.HeaightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+        Me.dgvListaBazPlatnik.ThemeStyle.HeaderStyle.Height = 30
+        Me.dgvListaBazPlatnik.ThemeStyle.ReadOnly = True
+        Me.dgvListaBazPlatnik.ThemeStyle.RowsStyle.BackColor = System.Drawing.Color.White
+        Me.dgvListaBazPlatnik.ThemeStyle.RowsStyle.BorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
+        Me.dgvListaBazPlatnik.ThemeStyle.RowsStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.dgvListaBazPlatnik.ThemeStyle.RowsStyle.ForeColor = System.Drawing.Color.FromArgb(CType(CType(71, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(94, Byte), Integer))
+        Me.dgvListaBazPlatnik.ThemeStyle.RowsStyle.Height = 25
+        Me.dgvListaBazPlatnik.ThemeStyle.RowsStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.dgvListaBazPlatnik.ThemeStyle.RowsStyle.SelectionForeColor = System.Drawing.Color.FromArgb(CType(CType(71, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(94, Byte), Integer))
         '
         'Label7
         '
@@ -381,7 +381,7 @@ Partial Class CheckPlatnikDatabase
         Me.Controls.Add(Me.chkDoNotUsePlatnik)
         Me.Controls.Add(Me.Guna2Button2)
         Me.Controls.Add(Me.Label7)
-        Me.Controls.Add(Me.dgvListaBazOptima)
+        Me.Controls.Add(Me.dgvListaBazPlatnik)
         Me.Controls.Add(Me.Guna2Separator2)
         Me.Controls.Add(Me.Guna2Separator1)
         Me.Controls.Add(Me.lblInfoText)
@@ -404,7 +404,7 @@ Partial Class CheckPlatnikDatabase
         Me.Margin = New System.Windows.Forms.Padding(2)
         Me.Name = "CheckPlatnikDatabase"
         Me.Size = New System.Drawing.Size(1217, 1269)
-        CType(Me.dgvListaBazOptima, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgvListaBazPlatnik, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -428,7 +428,7 @@ Partial Class CheckPlatnikDatabase
     Friend WithEvents Guna2Separator1 As Guna.UI2.WinForms.Guna2Separator
     Friend WithEvents lblInfoText As Label
     Friend WithEvents Guna2Separator2 As Guna.UI2.WinForms.Guna2Separator
-    Friend WithEvents dgvListaBazOptima As Guna.UI2.WinForms.Guna2DataGridView
+    Friend WithEvents dgvListaBazPlatnik As Guna.UI2.WinForms.Guna2DataGridView
     Friend WithEvents Label7 As Label
     Friend WithEvents Guna2Button2 As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Label8 As Label

@@ -46,7 +46,7 @@ Public Class CheckPlatnikDatabase
             Dim pl As New OleDb.OleDbCommand(sqlPlatnik, Form1.conn)
             ' OleDb binds ? placeholders by position, not by name. With no current row, CurrentRow
             ' is Nothing and the error ends in the Catch.
-            pl.Parameters.AddWithValue("pl_id", dgvListaBazOptima.CurrentRow.Cells(0).Value)
+            pl.Parameters.AddWithValue("pl_id", dgvListaBazPlatnik.CurrentRow.Cells(0).Value)
 
             pl.ExecuteNonQuery()
 
@@ -55,7 +55,7 @@ Public Class CheckPlatnikDatabase
                 where frm_bazaplatnik_id = ?"
             ' Companies linked through frm_bazaplatnik_id get the same -100 status.
             pl = New OleDb.OleDbCommand(sqlPlatnik, Form1.conn)
-            pl.Parameters.AddWithValue("frm_bazaplatnik_id", dgvListaBazOptima.CurrentRow.Cells(0).Value)
+            pl.Parameters.AddWithValue("frm_bazaplatnik_id", dgvListaBazPlatnik.CurrentRow.Cells(0).Value)
 
             pl.ExecuteNonQuery()
             Form1.Show_Platnik_Databases()

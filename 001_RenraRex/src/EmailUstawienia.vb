@@ -24,7 +24,7 @@ Public Class EmailUstawienia
     End Sub
 
     Private Sub btnSMTP_Click(sender As Object, e As EventArgs) Handles btnSMTP.Click
-        Ustawienia.PokazEkran(Form1.StmpServer1)
+        Ustawienia.PokazEkran(Form1.SmtpServer1)
     End Sub
 
     Private Sub btnSzablonZUS_Click(sender As Object, e As EventArgs) Handles btnSzablonZUS.Click

@@ -20,7 +20,7 @@ Partial Class Form1
     Friend WithEvents lblInfoConfig As Label
     Friend WithEvents btnWizardDatabase As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents SystemDatabaseCreate1 As SystemDatabaseCreate
-    Friend WithEvents StmpServer1 As SMTPServer
+    Friend WithEvents SmtpServer1 As SMTPServer
     Friend WithEvents CheckSystemControl1 As CheckSystemControl
     Friend WithEvents CheckPlatnikDatabase1 As CheckPlatnikDatabase
     Friend WithEvents btnWizardSMTP As Guna.UI2.WinForms.Guna2Button

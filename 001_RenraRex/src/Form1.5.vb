@@ -480,7 +480,7 @@ Partial Public Class Form1
         Try
             ' The checkbox column is added on every load, so the old columns are cleared first.
             ' Without that, repeated loads would stack extra checkbox columns.
-            Ksef1.dgvFimyKSEF.Columns.Clear()
+            Ksef1.dgvFirmyKSEF.Columns.Clear()
 
             Dim DeklaracjeSQL As String = "select frm_wpisid, frm_akronim as Nazwa, 
                 frm_nip as NIP, frm_ksef_system as System, frm_ksef_auth_type as Ident, frm_ksef_token as token from firmy
@@ -494,7 +494,7 @@ Partial Public Class Form1
             da.SelectCommand = cmd
             da.Fill(dtAsysInfo)
 
-            Ksef1.dgvFimyKSEF.DataSource = dtAsysInfo
+            Ksef1.dgvFirmyKSEF.DataSource = dtAsysInfo
 
             Dim nowaKolumna As New DataGridViewCheckBoxColumn
             nowaKolumna.HeaderText = "?"
@@ -502,15 +502,15 @@ Partial Public Class Form1
             ' values.
             nowaKolumna.FalseValue = "0"
             nowaKolumna.TrueValue = "1"
-            Ksef1.dgvFimyKSEF.Columns.Insert(0, nowaKolumna)
+            Ksef1.dgvFirmyKSEF.Columns.Insert(0, nowaKolumna)
             ' After the checkbox is inserted at index 0, the query columns shift by one. Index 1
             ' is frm_wpisid, 2 is Nazwa, 5 is Ident and 6 is token. Changing the SELECT order
             ' changes which columns are hidden.
-            Ksef1.dgvFimyKSEF.Columns(0).Width = 40
-            Ksef1.dgvFimyKSEF.Columns(1).Visible = False
-            Ksef1.dgvFimyKSEF.Columns(2).Width = 150
-            Ksef1.dgvFimyKSEF.Columns(5).Visible = False
-            Ksef1.dgvFimyKSEF.Columns(6).Visible = False
+            Ksef1.dgvFirmyKSEF.Columns(0).Width = 40
+            Ksef1.dgvFirmyKSEF.Columns(1).Visible = False
+            Ksef1.dgvFirmyKSEF.Columns(2).Width = 150
+            Ksef1.dgvFirmyKSEF.Columns(5).Visible = False
+            Ksef1.dgvFirmyKSEF.Columns(6).Visible = False
 
         Catch ex As Exception
             MsgBox("Wystąpił błąd: " + ex.Message)

@@ -198,7 +198,7 @@ Partial Public Class Form1
 
     Sub Show_Platnik_Databases()
         Try
-            CheckPlatnikDatabase1.dgvListaBazOptima.Columns.Clear()
+            CheckPlatnikDatabase1.dgvListaBazPlatnik.Columns.Clear()
 
             Dim sql As String = "Select pl_id as Nr, pl_nazwa as Nazwa, pl_typ as Typ, case pl_status when -100 then 'Usunięty' when 0 then 'OK' end as Status
                 from BazyPlatnik
@@ -208,11 +208,11 @@ Partial Public Class Form1
             Dim dt As New DataTable()
             adapter.SelectCommand = command
             adapter.Fill(dt)
-            CheckPlatnikDatabase1.dgvListaBazOptima.DataSource = dt
-            CheckPlatnikDatabase1.dgvListaBazOptima.Columns(0).Width = 20
-            CheckPlatnikDatabase1.dgvListaBazOptima.Columns(1).Width = 100
-            CheckPlatnikDatabase1.dgvListaBazOptima.Columns(2).Width = 100
-            CheckPlatnikDatabase1.dgvListaBazOptima.Columns(3).Width = 100
+            CheckPlatnikDatabase1.dgvListaBazPlatnik.DataSource = dt
+            CheckPlatnikDatabase1.dgvListaBazPlatnik.Columns(0).Width = 20
+            CheckPlatnikDatabase1.dgvListaBazPlatnik.Columns(1).Width = 100
+            CheckPlatnikDatabase1.dgvListaBazPlatnik.Columns(2).Width = 100
+            CheckPlatnikDatabase1.dgvListaBazPlatnik.Columns(3).Width = 100
         Catch ex As Exception
             MsgBox("Wystąpił błąd: " & ex.Message)
         End Try

@@ -105,7 +105,7 @@ Partial Class Form1
         Me.Kontrahenci1 = New KONTRAHENCI()
         Me.CheckPlatnikDatabase1 = New CheckPlatnikDatabase()
         Me.SystemDatabaseCreate1 = New SystemDatabaseCreate()
-        Me.StmpServer1 = New SMTPServer()
+        Me.SmtpServer1 = New SMTPServer()
         Me.Guna2HtmlToolTip1 = New Guna.UI2.WinForms.Guna2HtmlToolTip()
         Me.bgwFindNewDeklaracje = New System.ComponentModel.BackgroundWorker()
         Me.Guna2Panel1.SuspendLayout()
@@ -694,7 +694,7 @@ Partial Class Form1
         Me.Panel_fill.Controls.Add(Me.Kontrahenci1)
         Me.Panel_fill.Controls.Add(Me.CheckPlatnikDatabase1)
         Me.Panel_fill.Controls.Add(Me.SystemDatabaseCreate1)
-        Me.Panel_fill.Controls.Add(Me.StmpServer1)
+        Me.Panel_fill.Controls.Add(Me.SmtpServer1)
         Me.Panel_fill.CustomizableEdges = CustomizableEdges47
         Me.Panel_fill.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel_fill.Location = New System.Drawing.Point(660, 140)
@@ -839,14 +839,14 @@ Partial Class Form1
         Me.SystemDatabaseCreate1.TabIndex = 0
         Me.SystemDatabaseCreate1.Visible = False
         '
-        'StmpServer1
+        'SmtpServer1
         '
-        Me.StmpServer1.Location = New System.Drawing.Point(806, 62)
-        Me.StmpServer1.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
-        Me.StmpServer1.Name = "StmpServer1"
-        Me.StmpServer1.Size = New System.Drawing.Size(1242, 1546)
-        Me.StmpServer1.TabIndex = 1
-        Me.StmpServer1.Visible = False
+        Me.SmtpServer1.Location = New System.Drawing.Point(806, 62)
+        Me.SmtpServer1.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
+        Me.SmtpServer1.Name = "SmtpServer1"
+        Me.SmtpServer1.Size = New System.Drawing.Size(1242, 1546)
+        Me.SmtpServer1.TabIndex = 1
+        Me.SmtpServer1.Visible = False
         '
         'Guna2HtmlToolTip1
         '

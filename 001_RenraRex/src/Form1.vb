@@ -96,9 +96,9 @@ Partial Public Class Form1
         Panel_drugi.Visible = True
         Panel_fill.Visible = True
         Ustawienia1.Visible = False
-        StmpServer1.Visible = True
-        StmpServer1.Dock = DockStyle.Fill
-        StmpServer1.BringToFront()
+        SmtpServer1.Visible = True
+        SmtpServer1.Dock = DockStyle.Fill
+        SmtpServer1.BringToFront()
     End Sub
     ''' <summary>
     ''' Background loop that collects new declarations and sends reminders. It works only while

@@ -42,11 +42,11 @@ Partial Class KSEF
         Me.Label5 = New System.Windows.Forms.Label()
         Me.uxKsefOptionsGroup = New System.Windows.Forms.GroupBox()
         Me.uxLogField = New System.Windows.Forms.TextBox()
-        Me.dgvFimyKSEF = New Guna.UI2.WinForms.Guna2DataGridView()
+        Me.dgvFirmyKSEF = New Guna.UI2.WinForms.Guna2DataGridView()
         Me.Guna2Button1 = New Guna.UI2.WinForms.Guna2Button()
         Me.Guna2Button2 = New Guna.UI2.WinForms.Guna2Button()
         Me.uxKsefOptionsGroup.SuspendLayout()
-        CType(Me.dgvFimyKSEF, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgvFirmyKSEF, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'uxTimeToField
@@ -262,20 +262,20 @@ Partial Class KSEF
         Me.uxLogField.Size = New System.Drawing.Size(858, 725)
         Me.uxLogField.TabIndex = 26
         '
-        'dgvFimyKSEF
+        'dgvFirmyKSEF
         '
-        Me.dgvFimyKSEF.AllowDrop = True
-        Me.dgvFimyKSEF.AllowUserToAddRows = False
-        Me.dgvFimyKSEF.AllowUserToDeleteRows = False
-        Me.dgvFimyKSEF.AllowUserToResizeRows = False
+        Me.dgvFirmyKSEF.AllowDrop = True
+        Me.dgvFirmyKSEF.AllowUserToAddRows = False
+        Me.dgvFirmyKSEF.AllowUserToDeleteRows = False
+        Me.dgvFirmyKSEF.AllowUserToResizeRows = False
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         DataGridViewCellStyle1.ForeColor = System.Drawing.Color.Black
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Control
-        Me.dgvFimyKSEF.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
-        Me.dgvFimyKSEF.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
-        Me.dgvFimyKSEF.BackgroundColor = System.Drawing.SystemColors.ControlLight
-        Me.dgvFimyKSEF.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.dgvFirmyKSEF.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.dgvFirmyKSEF.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
+        Me.dgvFirmyKSEF.BackgroundColor = System.Drawing.SystemColors.ControlLight
+        Me.dgvFirmyKSEF.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.ActiveBorder
         DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
@@ -283,9 +283,9 @@ Partial Class KSEF
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.ControlDark
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.Color.Black
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.dgvFimyKSEF.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
-        Me.dgvFimyKSEF.ColumnHeadersHeight = 30
-        Me.dgvFimyKSEF.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+        Me.dgvFirmyKSEF.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.dgvFirmyKSEF.ColumnHeadersHeight = 30
+        Me.dgvFirmyKSEF.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle3.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -293,40 +293,40 @@ Partial Class KSEF
         DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle3.SelectionForeColor = System.Drawing.Color.Black
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.dgvFimyKSEF.DefaultCellStyle = DataGridViewCellStyle3
-        Me.dgvFimyKSEF.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
-        Me.dgvFimyKSEF.GridColor = System.Drawing.SystemColors.ButtonFace
-        Me.dgvFimyKSEF.Location = New System.Drawing.Point(118, 247)
-        Me.dgvFimyKSEF.Margin = New System.Windows.Forms.Padding(4)
-        Me.dgvFimyKSEF.Name = "dgvFimyKSEF"
-        Me.dgvFimyKSEF.RowHeadersVisible = False
-        Me.dgvFimyKSEF.RowHeadersWidth = 82
-        Me.dgvFimyKSEF.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.SystemColors.ControlLight
-        Me.dgvFimyKSEF.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.Black
-        Me.dgvFimyKSEF.RowTemplate.Height = 32
-        Me.dgvFimyKSEF.Size = New System.Drawing.Size(835, 1033)
-        Me.dgvFimyKSEF.TabIndex = 42
-        Me.dgvFimyKSEF.ThemeStyle.AlternatingRowsStyle.BackColor = System.Drawing.Color.White
-        Me.dgvFimyKSEF.ThemeStyle.AlternatingRowsStyle.Font = Nothing
-        Me.dgvFimyKSEF.ThemeStyle.AlternatingRowsStyle.ForeColor = System.Drawing.Color.Empty
-        Me.dgvFimyKSEF.ThemeStyle.AlternatingRowsStyle.SelectionBackColor = System.Drawing.Color.Empty
-        Me.dgvFimyKSEF.ThemeStyle.AlternatingRowsStyle.SelectionForeColor = System.Drawing.Color.Empty
-        Me.dgvFimyKSEF.ThemeStyle.BackColor = System.Drawing.SystemColors.ControlLight
-        Me.dgvFimyKSEF.ThemeStyle.GridColor = System.Drawing.SystemColors.ButtonFace
-        Me.dgvFimyKSEF.ThemeStyle.HeaderStyle.BackColor = System.Drawing.Color.FromArgb(CType(CType(100, Byte), Integer), CType(CType(88, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.dgvFimyKSEF.ThemeStyle.HeaderStyle.BorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
-        Me.dgvFimyKSEF.ThemeStyle.HeaderStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.dgvFimyKSEF.ThemeStyle.HeaderStyle.ForeColor = System.Drawing.Color.White
-        Me.dgvFimyKSEF.ThemeStyle.HeaderStyle.HeaightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.EnableResizing
-        Me.dgvFimyKSEF.ThemeStyle.HeaderStyle.Height = 30
-        Me.dgvFimyKSEF.ThemeStyle.ReadOnly = False
-        Me.dgvFimyKSEF.ThemeStyle.RowsStyle.BackColor = System.Drawing.Color.White
-        Me.dgvFimyKSEF.ThemeStyle.RowsStyle.BorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
-        Me.dgvFimyKSEF.ThemeStyle.RowsStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.dgvFimyKSEF.ThemeStyle.RowsStyle.ForeColor = System.Drawing.Color.FromArgb(CType(CType(71, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(94, Byte), Integer))
-        Me.dgvFimyKSEF.ThemeStyle.RowsStyle.Height = 32
-        Me.dgvFimyKSEF.ThemeStyle.RowsStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.dgvFimyKSEF.ThemeStyle.RowsStyle.SelectionForeColor = System.Drawing.Color.FromArgb(CType(CType(71, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(94, Byte), Integer))
+        Me.dgvFirmyKSEF.DefaultCellStyle = DataGridViewCellStyle3
+        Me.dgvFirmyKSEF.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.dgvFirmyKSEF.GridColor = System.Drawing.SystemColors.ButtonFace
+        Me.dgvFirmyKSEF.Location = New System.Drawing.Point(118, 247)
+        Me.dgvFirmyKSEF.Margin = New System.Windows.Forms.Padding(4)
+        Me.dgvFirmyKSEF.Name = "dgvFirmyKSEF"
+        Me.dgvFirmyKSEF.RowHeadersVisible = False
+        Me.dgvFirmyKSEF.RowHeadersWidth = 82
+        Me.dgvFirmyKSEF.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.SystemColors.ControlLight
+        Me.dgvFirmyKSEF.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.Black
+        Me.dgvFirmyKSEF.RowTemplate.Height = 32
+        Me.dgvFirmyKSEF.Size = New System.Drawing.Size(835, 1033)
+        Me.dgvFirmyKSEF.TabIndex = 42
+        Me.dgvFirmyKSEF.ThemeStyle.AlternatingRowsStyle.BackColor = System.Drawing.Color.White
+        Me.dgvFirmyKSEF.ThemeStyle.AlternatingRowsStyle.Font = Nothing
+        Me.dgvFirmyKSEF.ThemeStyle.AlternatingRowsStyle.ForeColor = System.Drawing.Color.Empty
+        Me.dgvFirmyKSEF.ThemeStyle.AlternatingRowsStyle.SelectionBackColor = System.Drawing.Color.Empty
+        Me.dgvFirmyKSEF.ThemeStyle.AlternatingRowsStyle.SelectionForeColor = System.Drawing.Color.Empty
+        Me.dgvFirmyKSEF.ThemeStyle.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.dgvFirmyKSEF.ThemeStyle.GridColor = System.Drawing.SystemColors.ButtonFace
+        Me.dgvFirmyKSEF.ThemeStyle.HeaderStyle.BackColor = System.Drawing.Color.FromArgb(CType(CType(100, Byte), Integer), CType(CType(88, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.dgvFirmyKSEF.ThemeStyle.HeaderStyle.BorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
+        Me.dgvFirmyKSEF.ThemeStyle.HeaderStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.dgvFirmyKSEF.ThemeStyle.HeaderStyle.ForeColor = System.Drawing.Color.White
+        Me.dgvFirmyKSEF.ThemeStyle.HeaderStyle.HeaightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+        Me.dgvFirmyKSEF.ThemeStyle.HeaderStyle.Height = 30
+        Me.dgvFirmyKSEF.ThemeStyle.ReadOnly = False
+        Me.dgvFirmyKSEF.ThemeStyle.RowsStyle.BackColor = System.Drawing.Color.White
+        Me.dgvFirmyKSEF.ThemeStyle.RowsStyle.BorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
+        Me.dgvFirmyKSEF.ThemeStyle.RowsStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.875!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.dgvFirmyKSEF.ThemeStyle.RowsStyle.ForeColor = System.Drawing.Color.FromArgb(CType(CType(71, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(94, Byte), Integer))
+        Me.dgvFirmyKSEF.ThemeStyle.RowsStyle.Height = 32
+        Me.dgvFirmyKSEF.ThemeStyle.RowsStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.dgvFirmyKSEF.ThemeStyle.RowsStyle.SelectionForeColor = System.Drawing.Color.FromArgb(CType(CType(71, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(94, Byte), Integer))
         '
         'Guna2Button1
         '
@@ -368,7 +368,7 @@ Partial Class KSEF
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.Guna2Button2)
         Me.Controls.Add(Me.Guna2Button1)
-        Me.Controls.Add(Me.dgvFimyKSEF)
+        Me.Controls.Add(Me.dgvFirmyKSEF)
         Me.Controls.Add(Me.uxTimeToField)
         Me.Controls.Add(Me.uxDateFromField)
         Me.Controls.Add(Me.uxTimeFromField)
@@ -383,7 +383,7 @@ Partial Class KSEF
         Me.Size = New System.Drawing.Size(2048, 1487)
         Me.uxKsefOptionsGroup.ResumeLayout(False)
         Me.uxKsefOptionsGroup.PerformLayout()
-        CType(Me.dgvFimyKSEF, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgvFirmyKSEF, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -405,7 +405,7 @@ Partial Class KSEF
     Friend WithEvents Label5 As Label
     Friend WithEvents uxKsefOptionsGroup As GroupBox
     Friend WithEvents uxLogField As TextBox
-    Friend WithEvents dgvFimyKSEF As Guna.UI2.WinForms.Guna2DataGridView
+    Friend WithEvents dgvFirmyKSEF As Guna.UI2.WinForms.Guna2DataGridView
     Friend WithEvents Guna2Button1 As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Guna2Button2 As Guna.UI2.WinForms.Guna2Button
 End Class

@@ -55,7 +55,7 @@ Public Class KSEF
 
     Private Function GetDownloadingFunction(request As DownloadInvoicesRequest, cancellationToken As CancellationToken) As Func(Of Task(Of Result(Of IReadOnlyCollection(Of DownloadInvoiceResponse))))
         ' The download starts only when BindTry calls this function, not when it is built.
-        Return Function() DownloadForFirms(request, Me.dgvFimyKSEF, cancellationToken)
+        Return Function() DownloadForFirms(request, Me.dgvFirmyKSEF, cancellationToken)
     End Function
 
     Public Sub New()

@@ -34,10 +34,10 @@ Partial Class KSeF_Wizualizacja
         Me.dgvListaFaktur = New Guna.UI2.WinForms.Guna2DataGridView()
         Me.txtOpis = New Guna.UI2.WinForms.Guna2TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.Guna2CustomCheckBox1 = New Guna.UI2.WinForms.Guna2CustomCheckBox()
+        Me.chkSprzedaz = New Guna.UI2.WinForms.Guna2CustomCheckBox()
         Me.btnFiltruj = New Guna.UI2.WinForms.Guna2Button()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.chkDRA = New Guna.UI2.WinForms.Guna2CustomCheckBox()
+        Me.chkZakup = New Guna.UI2.WinForms.Guna2CustomCheckBox()
         Me.Guna2Button3 = New Guna.UI2.WinForms.Guna2Button()
         Me.txtNrKSeF = New Guna.UI2.WinForms.Guna2TextBox()
         Me.txtWaluta = New Guna.UI2.WinForms.Guna2TextBox()
@@ -236,24 +236,24 @@ Partial Class KSeF_Wizualizacja
         Me.Label1.TabIndex = 168
         Me.Label1.Text = "     Sprzedaż"
         '
-        'Guna2CustomCheckBox1
+        'chkSprzedaz
         '
-        Me.Guna2CustomCheckBox1.Checked = True
-        Me.Guna2CustomCheckBox1.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.Guna2CustomCheckBox1.CheckedState.BorderRadius = 6
-        Me.Guna2CustomCheckBox1.CheckedState.BorderThickness = 0
-        Me.Guna2CustomCheckBox1.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.Guna2CustomCheckBox1.Location = New System.Drawing.Point(476, 112)
-        Me.Guna2CustomCheckBox1.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
-        Me.Guna2CustomCheckBox1.Name = "Guna2CustomCheckBox1"
-        Me.Guna2CustomCheckBox1.Size = New System.Drawing.Size(44, 44)
-        Me.Guna2CustomCheckBox1.TabIndex = 167
-        Me.Guna2CustomCheckBox1.Tag = "'1'"
-        Me.Guna2CustomCheckBox1.Text = "test"
-        Me.Guna2CustomCheckBox1.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
-        Me.Guna2CustomCheckBox1.UncheckedState.BorderRadius = 6
-        Me.Guna2CustomCheckBox1.UncheckedState.BorderThickness = 0
-        Me.Guna2CustomCheckBox1.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkSprzedaz.Checked = True
+        Me.chkSprzedaz.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkSprzedaz.CheckedState.BorderRadius = 6
+        Me.chkSprzedaz.CheckedState.BorderThickness = 0
+        Me.chkSprzedaz.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkSprzedaz.Location = New System.Drawing.Point(476, 112)
+        Me.chkSprzedaz.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
+        Me.chkSprzedaz.Name = "chkSprzedaz"
+        Me.chkSprzedaz.Size = New System.Drawing.Size(44, 44)
+        Me.chkSprzedaz.TabIndex = 167
+        Me.chkSprzedaz.Tag = "'1'"
+        Me.chkSprzedaz.Text = "test"
+        Me.chkSprzedaz.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkSprzedaz.UncheckedState.BorderRadius = 6
+        Me.chkSprzedaz.UncheckedState.BorderThickness = 0
+        Me.chkSprzedaz.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
         '
         'btnFiltruj
         '
@@ -284,24 +284,24 @@ Partial Class KSeF_Wizualizacja
         Me.Label4.TabIndex = 164
         Me.Label4.Text = "     Zakup"
         '
-        'chkDRA
+        'chkZakup
         '
-        Me.chkDRA.Checked = True
-        Me.chkDRA.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.chkDRA.CheckedState.BorderRadius = 6
-        Me.chkDRA.CheckedState.BorderThickness = 0
-        Me.chkDRA.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.chkDRA.Location = New System.Drawing.Point(476, 54)
-        Me.chkDRA.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
-        Me.chkDRA.Name = "chkDRA"
-        Me.chkDRA.Size = New System.Drawing.Size(44, 44)
-        Me.chkDRA.TabIndex = 163
-        Me.chkDRA.Tag = "'2'"
-        Me.chkDRA.Text = "test"
-        Me.chkDRA.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
-        Me.chkDRA.UncheckedState.BorderRadius = 6
-        Me.chkDRA.UncheckedState.BorderThickness = 0
-        Me.chkDRA.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkZakup.Checked = True
+        Me.chkZakup.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkZakup.CheckedState.BorderRadius = 6
+        Me.chkZakup.CheckedState.BorderThickness = 0
+        Me.chkZakup.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkZakup.Location = New System.Drawing.Point(476, 54)
+        Me.chkZakup.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
+        Me.chkZakup.Name = "chkZakup"
+        Me.chkZakup.Size = New System.Drawing.Size(44, 44)
+        Me.chkZakup.TabIndex = 163
+        Me.chkZakup.Tag = "'2'"
+        Me.chkZakup.Text = "test"
+        Me.chkZakup.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkZakup.UncheckedState.BorderRadius = 6
+        Me.chkZakup.UncheckedState.BorderThickness = 0
+        Me.chkZakup.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
         '
         'Guna2Button3
         '
@@ -661,10 +661,10 @@ Partial Class KSeF_Wizualizacja
         Me.Controls.Add(Me.txtKontrahent)
         Me.Controls.Add(Me.txtNrFaktury)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Guna2CustomCheckBox1)
+        Me.Controls.Add(Me.chkSprzedaz)
         Me.Controls.Add(Me.btnFiltruj)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.chkDRA)
+        Me.Controls.Add(Me.chkZakup)
         Me.Margin = New System.Windows.Forms.Padding(6, 6, 6, 6)
         Me.Name = "KSeF_Wizualizacja"
         Me.Size = New System.Drawing.Size(3726, 1652)
@@ -694,10 +694,10 @@ Partial Class KSeF_Wizualizacja
     Friend WithEvents txtKontrahent As Guna.UI2.WinForms.Guna2TextBox
     Friend WithEvents txtNrFaktury As Guna.UI2.WinForms.Guna2TextBox
     Friend WithEvents Label1 As Label
-    Friend WithEvents Guna2CustomCheckBox1 As Guna.UI2.WinForms.Guna2CustomCheckBox
+    Friend WithEvents chkSprzedaz As Guna.UI2.WinForms.Guna2CustomCheckBox
     Friend WithEvents btnFiltruj As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Label4 As Label
-    Friend WithEvents chkDRA As Guna.UI2.WinForms.Guna2CustomCheckBox
+    Friend WithEvents chkZakup As Guna.UI2.WinForms.Guna2CustomCheckBox
     Friend WithEvents Guna2Button3 As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Guna2Button1 As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents uxDateToField As DateTimePicker

@@ -194,7 +194,7 @@ Public Class KSeF_Wizualizacja
 
     End Sub
 
-    Private Sub chkDRA_Click(sender As Object, e As EventArgs) Handles chkDRA.Click, Guna2CustomCheckBox1.Click
+    Private Sub chkZakupSprzedaz_Click(sender As Object, e As EventArgs) Handles chkZakup.Click, chkSprzedaz.Click
         change_filter()
     End Sub
 

@@ -25,7 +25,7 @@ Partial Class RAKS
         Dim DataGridViewCellStyle7 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle8 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle9 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.btnDeleteBuchalter = New Guna.UI2.WinForms.Guna2Button()
+        Me.btnDeleteRAKS = New Guna.UI2.WinForms.Guna2Button()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.dgvListaBazRAKS = New Guna.UI2.WinForms.Guna2DataGridView()
         Me.Guna2Separator1 = New Guna.UI2.WinForms.Guna2Separator()
@@ -40,21 +40,21 @@ Partial Class RAKS
         CType(Me.dgvListaBazRAKS, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'btnDeleteBuchalter
+        'btnDeleteRAKS
         '
-        Me.btnDeleteBuchalter.BorderRadius = 6
-        Me.btnDeleteBuchalter.DisabledState.BorderColor = System.Drawing.Color.DarkGray
-        Me.btnDeleteBuchalter.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
-        Me.btnDeleteBuchalter.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
-        Me.btnDeleteBuchalter.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
-        Me.btnDeleteBuchalter.FillColor = System.Drawing.Color.DarkGray
-        Me.btnDeleteBuchalter.Font = New System.Drawing.Font("Segoe UI", 10.0!, System.Drawing.FontStyle.Bold)
-        Me.btnDeleteBuchalter.ForeColor = System.Drawing.Color.White
-        Me.btnDeleteBuchalter.Location = New System.Drawing.Point(1092, 802)
-        Me.btnDeleteBuchalter.Name = "btnDeleteBuchalter"
-        Me.btnDeleteBuchalter.Size = New System.Drawing.Size(236, 386)
-        Me.btnDeleteBuchalter.TabIndex = 80
-        Me.btnDeleteBuchalter.Text = "Usuń serwer"
+        Me.btnDeleteRAKS.BorderRadius = 6
+        Me.btnDeleteRAKS.DisabledState.BorderColor = System.Drawing.Color.DarkGray
+        Me.btnDeleteRAKS.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
+        Me.btnDeleteRAKS.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
+        Me.btnDeleteRAKS.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
+        Me.btnDeleteRAKS.FillColor = System.Drawing.Color.DarkGray
+        Me.btnDeleteRAKS.Font = New System.Drawing.Font("Segoe UI", 10.0!, System.Drawing.FontStyle.Bold)
+        Me.btnDeleteRAKS.ForeColor = System.Drawing.Color.White
+        Me.btnDeleteRAKS.Location = New System.Drawing.Point(1092, 802)
+        Me.btnDeleteRAKS.Name = "btnDeleteRAKS"
+        Me.btnDeleteRAKS.Size = New System.Drawing.Size(236, 386)
+        Me.btnDeleteRAKS.TabIndex = 80
+        Me.btnDeleteRAKS.Text = "Usuń serwer"
         '
         'Label7
         '
@@ -230,7 +230,7 @@ Partial Class RAKS
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.txtServerRAKS)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.btnDeleteBuchalter)
+        Me.Controls.Add(Me.btnDeleteRAKS)
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.dgvListaBazRAKS)
         Me.Controls.Add(Me.Guna2Separator1)
@@ -248,7 +248,7 @@ Partial Class RAKS
 
     End Sub
 
-    Friend WithEvents btnDeleteBuchalter As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnDeleteRAKS As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Label7 As Label
     Friend WithEvents dgvListaBazRAKS As Guna.UI2.WinForms.Guna2DataGridView
     Friend WithEvents Guna2Separator1 As Guna.UI2.WinForms.Guna2Separator

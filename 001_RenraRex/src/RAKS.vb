@@ -13,7 +13,7 @@ Public Class RAKS
         Me.Visible = False
     End Sub
 
-    Private Sub btnDeleteBuchalter_Click(sender As Object, e As EventArgs) Handles btnDeleteBuchalter.Click
+    Private Sub btnDeleteBuchalter_Click(sender As Object, e As EventArgs) Handles btnDeleteRAKS.Click
         ' No selected row means no id to remove.
         If dgvListaBazRAKS.CurrentRow Is Nothing Then Exit Sub
         ' Nothing is removed: the server gets status -100, and its linked companies are marked

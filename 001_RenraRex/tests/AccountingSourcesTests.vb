@@ -109,7 +109,7 @@ Partial Public Class ProgramTests
                       Dim firms = "select concat(frm_nip, '|', frm_akronim, '|', frm_status, '|', frm_bazaplatnik_id, '|', frm_id_platnik_w_bazie) from Firmy where frm_nip like '81100000%' order by 1"
                       Assert.Equal({$"8110000001|Ósemka z ręki|1|{id}|7", $"8110000002|Nowa Ósemka|0|{id}|8"}, MainRows(firms))
 
-                      Remove8(screen.dgvListaBazOptima, id, screen.Guna2Button2)
+                      Remove8(screen.dgvListaBazPlatnik, id, screen.Guna2Button2)
                       Assert.Equal({"-100"}, MainRows("select pl_status from BazyPlatnik where pl_id = " & id))
                       Assert.Equal({$"8110000001|Ósemka z ręki|-100|{id}|7", $"8110000002|Nowa Ósemka|-100|{id}|8"}, MainRows(firms))
                   End Sub)
@@ -208,11 +208,11 @@ Partial Public Class ProgramTests
                       Assert.Equal(0, ClickClosingMessages(f.Raks1.btnSaveRAKS))
                       Assert.Equal(linked, MainRows(Firms8 & "81300000%' order by 1"))
 
-                      Remove8(f.Raks1.dgvListaBazRAKS, id, f.Raks1.btnDeleteBuchalter)
+                      Remove8(f.Raks1.dgvListaBazRAKS, id, f.Raks1.btnDeleteRAKS)
                       Assert.Equal({"-100", "-100"}, MainRows("select frm_status from Firmy where frm_nip like '81300000%'"))
                       ' With no row selected there is nothing to remove.
                       f.Raks1.dgvListaBazRAKS.CurrentCell = Nothing
-                      Assert.Equal(0, ClickClosingMessages(f.Raks1.btnDeleteBuchalter))
+                      Assert.Equal(0, ClickClosingMessages(f.Raks1.btnDeleteRAKS))
                   End Sub)
     End Sub
 End Class

@@ -123,8 +123,8 @@ Partial Public Class ProgramTests
                       Assert.Equal({"PKT/L2"}, shown())
                       v.txtKontrahentName.Text = ""
                       ' Unticking the sales box filters at once.
-                      GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.Guna2CustomCheckBox1, {EventArgs.Empty})
-                      Assert.False(v.Guna2CustomCheckBox1.Checked)
+                      GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.chkSprzedaz, {EventArgs.Empty})
+                      Assert.False(v.chkSprzedaz.Checked)
                       Assert.Equal({"PKT/L2"}, shown())
 
                       Dim row = v.dgvListaFaktur.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(3).Value = "PKT/L2")

@@ -312,7 +312,7 @@ Partial Public Class ProgramTests
                    f.btnKonfiguracja.PerformClick()
                    f.Ustawienia1.btnEmail.PerformClick()
                    f.EmailUstawienia1.btnSMTP.PerformClick()
-                   Dim s = f.StmpServer1
+                   Dim s = f.SmtpServer1
                    s.txtSenderEmail.Text = "kasia@example.test"
                    s.txtSenderName.Text = "Biuro T9"
                    s.txtSMTPUserName.Text = "biuro@example.test"

@@ -28,7 +28,7 @@ namespace Ksef.Invoices.Services.Services.KsefAuth
 			KsefOptions options,
 			CancellationToken cancellationToken)
 		{
-			return await service.GetAuthChallange(options, cancellationToken)
+			return await service.GetAuthChallenge(options, cancellationToken)
 				.Bind(challenge => service.InitSessionUsingToken(options, challenge, cancellationToken))
 				.Map(token => new KsefSession(options.ToSessionStoreKey(), token, DateTimeOffset.UtcNow.ToUnixTimeMilliseconds()))
 				.MapError(err => err.ToString());
@@ -68,7 +68,7 @@ namespace Ksef.Invoices.Services.Services.KsefAuth
 		/// <summary>
 		/// Asks for a login challenge using the default retry count of three.
 		/// </summary>
-		private static async Task<Result<KsefAuthChallengeResponse, KsefException>> GetAuthChallange(this IKsefAuthService authSerivce,
+		private static async Task<Result<KsefAuthChallengeResponse, KsefException>> GetAuthChallenge(this IKsefAuthService authService,
 			KsefOptions options,
 			CancellationToken cancellationToken)
         {
@@ -80,7 +80,7 @@ namespace Ksef.Invoices.Services.Services.KsefAuth
 					Identifier = options.AuthIdentifierValue
 				}
 			};
-			return await KsefResponse.From(() => authSerivce.OnlineSessionAuthorisationChallenge(authRequest), cancellationToken: cancellationToken);
+			return await KsefResponse.From(() => authService.OnlineSessionAuthorisationChallenge(authRequest), cancellationToken: cancellationToken);
         }
 
 		private static Result<InitSessionTokenRequest> CreateInitSessionTokenRequestXml(

@@ -35,13 +35,13 @@ namespace Ksef.Invoices.Services.KsefServices
 			Services.KsefAuth.IKsefAuthService ksefAuthService,
 			ISessionStore sessionStore,
 			IOptionsMonitor<KsefOptions> options,
-			ILogger<KsefAuthHeaderHandler> _logger)
+			ILogger<KsefAuthHeaderHandler> logger)
 		{
 			_authSemaphore = new SemaphoreSlim(1, 1);
 			_ksefAuthService = ksefAuthService ?? throw new ArgumentNullException(nameof(ksefAuthService));
 			_options = options ?? throw new ArgumentNullException(nameof(options));
 			_sessionStore = sessionStore ?? throw new ArgumentNullException(nameof(sessionStore));
-			this._logger = _logger;
+			_logger = logger;
 			// A settings change may switch identity, so the stored session for the new settings is
 			// dropped.
 			_options.OnChange(InvalidateSession);

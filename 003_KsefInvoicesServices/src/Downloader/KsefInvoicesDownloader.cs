@@ -102,11 +102,11 @@ internal sealed class KsefInvoicesDownloader : IKsefInvoicesDownloader
             .ToArray();
     }
 
-    private void LogError((KsefException error, int) data)
+    private void LogError((KsefException error, int retriesLeft) data)
     {
         // The logger field may be null but is used here without a null check.
         _logger.LogError("{Error}", ToString(data.error));
-        _logger.LogError("Number of retries left: {RetiresLeft}", data.Item2);
+        _logger.LogError("Number of retries left: {RetriesLeft}", data.retriesLeft);
     }
 
     private async Task<Result<KsefInvoiceHeader[]>> QueryInvoices(

@@ -134,8 +134,7 @@ namespace Ksef.Invoices.Services.Services.KsefAuth
             using var rsa = GetKsefPublicCert(options);
 
             var bytes = Encoding.UTF8.GetBytes(textToEncrypt);
-			var base64Encrypted = Convert.ToBase64String(rsa.Encrypt(bytes, System.Security.Cryptography.RSAEncryptionPadding.Pkcs1));
-			return base64Encrypted;
+			return Convert.ToBase64String(rsa.Encrypt(bytes, System.Security.Cryptography.RSAEncryptionPadding.Pkcs1));
 		}
 
 		/// <summary>

@@ -37,7 +37,7 @@ namespace Ksef.Invoices.Parsers.Tests
             Assert.Contains("X-1", Assert.Single(result.MessageLog));
 
             Assert.True(result.Value.SerializeToXml(true).IsError); // no tax office chosen yet
-            result.Value.Naglowek.KodUrzedu = (TKodUS)1428;
+            result.Value.Naglowek.KodUrzedu = TKodUS.Item1428;
             var xml = result.Value.SerializeToXml(true);
             Assert.False(xml.IsError, xml.ErrorMessage);
             Assert.Contains("<KodUrzedu>1428</KodUrzedu>", xml.Value);

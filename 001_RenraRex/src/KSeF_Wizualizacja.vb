@@ -339,7 +339,7 @@ Public Class KSeF_Wizualizacja
         ' KodUrzedu is set only when a JPK exists and the office (URZĄD SKARBOWY W SOCHACZEWIE)
         ' parses as a TKodUS member.
         If _jpk IsNot Nothing AndAlso [Enum].TryParse("Item1428", result) Then
-            _jpk.Naglowek.KodUrzedu = 1428
+            _jpk.Naglowek.KodUrzedu = result
         End If
     End Sub
 

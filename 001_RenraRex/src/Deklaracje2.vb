@@ -46,7 +46,7 @@ Public Class deklaracje2
         ' Only direct child controls are scanned. Email and SMS are left out because their Tags
         ' are not type codes, so they would add 'CIT8' again.
         For Each chk As Guna.UI2.WinForms.Guna2CustomCheckBox In Controls.OfType(Of Guna.UI2.WinForms.Guna2CustomCheckBox)().Where(Function(c) c.Checked AndAlso c IsNot chkEmail AndAlso c IsNot chkSMS)
-            wybranedeklaracje.Add(CType(chk.Tag.ToString(), String))
+            wybranedeklaracje.Add(chk.Tag.ToString())
         Next
         If wybranedeklaracje.Count = 1 Then
             DeklaracjeFiltr = wybranedeklaracje(0)
@@ -65,7 +65,7 @@ Public Class deklaracje2
         DeklaracjeFiltr = ""
         Dim wybranedeklaracje As New List(Of String)()
         For Each chk As Guna.UI2.WinForms.Guna2CustomCheckBox In Controls.OfType(Of Guna.UI2.WinForms.Guna2CustomCheckBox)().Where(Function(c) c.Checked AndAlso c IsNot chkEmail AndAlso c IsNot chkSMS)
-            wybranedeklaracje.Add(CType(chk.Tag.ToString(), String))
+            wybranedeklaracje.Add(chk.Tag.ToString())
         Next
 
         If wybranedeklaracje.Count = 1 Then

@@ -414,23 +414,23 @@ Partial Public Class Form1
         ' and only shows btnLicenseOffLimit. Codes not listed here just refresh the button.
         Select Case e.ProgressPercentage
             Case 10
-                btnStatus.Image = CType(My.Resources.ResourceManager.GetObject("download512"), Image)
+                btnStatus.Image = My.Resources.download512
             Case 30
-                btnStatus.Image = CType(My.Resources.ResourceManager.GetObject("sendemail512"), Image)
+                btnStatus.Image = My.Resources.sendemail512
             Case 35
-                btnStatus.Image = CType(My.Resources.ResourceManager.GetObject("sendemail512"), Image)
+                btnStatus.Image = My.Resources.sendemail512
                 ' Codes 35 and 45 show the current counters on the button, and code 100 clears the
                 ' text again.
                 btnStatus.Text = NumberOfEmails
             Case 40
-                btnStatus.Image = CType(My.Resources.ResourceManager.GetObject("sendsms512"), Image)
+                btnStatus.Image = My.Resources.sendsms512
             Case 45
-                btnStatus.Image = CType(My.Resources.ResourceManager.GetObject("sendsms512"), Image)
+                btnStatus.Image = My.Resources.sendsms512
                 btnStatus.Text = NumberOfSMS
             Case 90
-                btnStatus.Image = CType(My.Resources.ResourceManager.GetObject("wait512"), Image)
+                btnStatus.Image = My.Resources.wait512
             Case 100
-                btnStatus.Image = CType(My.Resources.ResourceManager.GetObject("pause512"), Image)
+                btnStatus.Image = My.Resources.pause512
                 btnStatus.Text = ""
 
             Case 666
@@ -482,19 +482,19 @@ Partial Public Class Form1
             ' Without that, repeated loads would stack extra checkbox columns.
             Ksef1.dgvFirmyKSEF.Columns.Clear()
 
-            Dim DeklaracjeSQL As String = "select frm_wpisid, frm_akronim as Nazwa, 
+            Dim FirmyKSEFSQL As String = "select frm_wpisid, frm_akronim as Nazwa, 
                 frm_nip as NIP, frm_ksef_system as System, frm_ksef_auth_type as Ident, frm_ksef_token as token from firmy
                 where frm_ksef_token is not null
                 and frm_status = 1"
             Dim cmd As New OleDbCommand
             Dim da As New OleDbDataAdapter
-            Dim dtAsysInfo As New System.Data.DataTable
+            Dim dtFirmyKSEF As New System.Data.DataTable
             cmd.Connection = conn
-            cmd.CommandText = DeklaracjeSQL
+            cmd.CommandText = FirmyKSEFSQL
             da.SelectCommand = cmd
-            da.Fill(dtAsysInfo)
+            da.Fill(dtFirmyKSEF)
 
-            Ksef1.dgvFirmyKSEF.DataSource = dtAsysInfo
+            Ksef1.dgvFirmyKSEF.DataSource = dtFirmyKSEF
 
             Dim nowaKolumna As New DataGridViewCheckBoxColumn
             nowaKolumna.HeaderText = "?"

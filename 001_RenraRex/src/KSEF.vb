@@ -160,27 +160,27 @@ Public Class KSEF
             ' order. firm_id, inv_description and the last two flags are literals in the SQL.
             Dim parameters As New List(Of Object) From {invoice.Header.InvoiceReferenceNumber, invoice.Header.KsefReferenceNumber, CStr(invoice.Header.InvoiceGroup), invoice.Xml}
 
-            Dim deserializatedFaktura = XmlParser.Parse(Of XsdModels.Fa2.Faktura)(invoice.Xml)
+            Dim deserializedFaktura = XmlParser.Parse(Of XsdModels.Fa2.Faktura)(invoice.Xml)
             ' An invoice that can't be read is not saved; the others still are.
-            If (Not deserializatedFaktura.IsSuccess) Then
-                MessageBox.Show(deserializatedFaktura.ErrorMessage, "Błąd", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If (Not deserializedFaktura.IsSuccess) Then
+                MessageBox.Show(deserializedFaktura.ErrorMessage, "Błąd", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Continue For
             End If
 
-            Dim dateAddNew As String = deserializatedFaktura.Value.Naglowek.DataWytworzeniaFa.ToLocalTime()
+            Dim dateAddNew As String = deserializedFaktura.Value.Naglowek.DataWytworzeniaFa.ToLocalTime()
             ' The time part is characters 11 to 19 of the string form, so this relies on the
             ' culture writing a 10-character date first.
             Dim dateAdd As String = Year(dateAddNew) & "-" & Format(Month(dateAddNew), "00") & "-" & Format(DateAndTime.Day(dateAddNew), "00") & Mid(dateAddNew, 11, 9)
             Dim dateDelivery As String
-            If deserializatedFaktura.Value.Fa.P_6Specified Then
-                dateDelivery = Year(deserializatedFaktura.Value.Fa.P_6) & "-" & Format(Month(deserializatedFaktura.Value.Fa.P_6), "00") & "-" & Format(DateAndTime.Day(deserializatedFaktura.Value.Fa.P_6), "00")
+            If deserializedFaktura.Value.Fa.P_6Specified Then
+                dateDelivery = Year(deserializedFaktura.Value.Fa.P_6) & "-" & Format(Month(deserializedFaktura.Value.Fa.P_6), "00") & "-" & Format(DateAndTime.Day(deserializedFaktura.Value.Fa.P_6), "00")
             Else
                 dateDelivery = ""
             End If
             Dim dueDate As String
             ' Only the first payment term is stored.
-            If deserializatedFaktura.Value.Fa.Platnosc?.TerminPlatnosci IsNot Nothing Then
-                For Each termin In deserializatedFaktura.Value.Fa.Platnosc.TerminPlatnosci
+            If deserializedFaktura.Value.Fa.Platnosc?.TerminPlatnosci IsNot Nothing Then
+                For Each termin In deserializedFaktura.Value.Fa.Platnosc.TerminPlatnosci
                     dueDate = Year(termin.Termin) & "-" & Format(Month(termin.Termin), "00") & "-" & Format(DateAndTime.Day(termin.Termin), "00")
                     Exit For
                 Next
@@ -190,10 +190,10 @@ Public Class KSEF
             Dim accountNr As String
             ' Several accounts store a marker text, and no Platnosc or no account list stores
             ' another. An empty list leaves Nothing, which is bound as "".
-            If deserializatedFaktura.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing AndAlso deserializatedFaktura.Value.Fa.Platnosc.RachunekBankowy.Count > 1 Then
+            If deserializedFaktura.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing AndAlso deserializedFaktura.Value.Fa.Platnosc.RachunekBankowy.Count > 1 Then
                 accountNr = "wiele numerów"
-            ElseIf deserializatedFaktura.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing Then
-                For Each account In deserializatedFaktura.Value.Fa.Platnosc.RachunekBankowy
+            ElseIf deserializedFaktura.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing Then
+                For Each account In deserializedFaktura.Value.Fa.Platnosc.RachunekBankowy
                     accountNr = account.NrRB
                 Next
             Else
@@ -202,11 +202,11 @@ Public Class KSEF
 
             Dim paymentDate As String = Nothing
             Dim paid As Integer = 0
-            If deserializatedFaktura.Value.Fa.Platnosc?.DataZaplaty IsNot Nothing Then
-                paymentDate = Year(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty) & "-" & Format(Month(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty), "00") & "-" & Format(DateAndTime.Day(deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty), "00")
+            If deserializedFaktura.Value.Fa.Platnosc?.DataZaplaty IsNot Nothing Then
+                paymentDate = Year(deserializedFaktura.Value.Fa.Platnosc.DataZaplaty) & "-" & Format(Month(deserializedFaktura.Value.Fa.Platnosc.DataZaplaty), "00") & "-" & Format(DateAndTime.Day(deserializedFaktura.Value.Fa.Platnosc.DataZaplaty), "00")
                 ' A set payment date stores the word "zapłacono" with paid = 1 instead of the
                 ' date. Without DataZaplaty, paymentDate stays Nothing and paid stays 0.
-                If deserializatedFaktura.Value.Fa.Platnosc.DataZaplaty.ToString <> "0001-01-01 00:00:00" Then
+                If deserializedFaktura.Value.Fa.Platnosc.DataZaplaty.ToString <> "0001-01-01 00:00:00" Then
                     paymentDate = "zapłacono"
                     paid = 1
                 Else
@@ -218,13 +218,13 @@ Public Class KSEF
             ' The 11 placeholders plus the final one must match the 12 values added below.
             query = query & "?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, '', ?, 0, 0)"
             parameters.AddRange(New Object() {
-                deserializatedFaktura.Value.Podmiot1.DaneIdentyfikacyjne.NIP.ToString(),
+                deserializedFaktura.Value.Podmiot1.DaneIdentyfikacyjne.NIP.ToString(),
                 dateAdd,
-                deserializatedFaktura.Value.Podmiot1.DaneIdentyfikacyjne.Nazwa.ToString(),
+                deserializedFaktura.Value.Podmiot1.DaneIdentyfikacyjne.Nazwa.ToString(),
                 invoice.Header.net,
                 invoice.Header.vat,
                 invoice.Header.gross,
-                deserializatedFaktura.Value.Fa.KodWaluty.ToString(),
+                deserializedFaktura.Value.Fa.KodWaluty.ToString(),
                 accountNr,
                 dueDate,
                 paymentDate,

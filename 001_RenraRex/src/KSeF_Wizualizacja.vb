@@ -29,7 +29,7 @@ Public Class KSeF_Wizualizacja
     ''' </summary>
     Public FakturyFiltr As String = "'1', '2'"
 
-    Dim _isInitilized As Boolean
+    Dim _isInitialized As Boolean
 
     Dim _invoiceDataList As List(Of Global.Ksef.Invoices.Transformers.JpkVat.Models.KsefInvoiceData) = New List(Of Global.Ksef.Invoices.Transformers.JpkVat.Models.KsefInvoiceData)
 

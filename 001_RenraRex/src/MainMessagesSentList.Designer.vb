@@ -28,9 +28,9 @@ Partial Class MainMessagesSentList
         Me.dgvListaPowiadomienia = New Guna.UI2.WinForms.Guna2DataGridView()
         Me.Guna2Button3 = New Guna.UI2.WinForms.Guna2Button()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.chkDeleted = New Guna.UI2.WinForms.Guna2CustomCheckBox()
+        Me.chkSMS = New Guna.UI2.WinForms.Guna2CustomCheckBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.chkNew = New Guna.UI2.WinForms.Guna2CustomCheckBox()
+        Me.chkEmail = New Guna.UI2.WinForms.Guna2CustomCheckBox()
         Me.WebView21 = New Microsoft.Web.WebView2.WinForms.WebView2()
         Me.btnWebBrowserClose = New Guna.UI2.WinForms.Guna2Button()
         Me.Label11 = New System.Windows.Forms.Label()
@@ -140,24 +140,24 @@ Partial Class MainMessagesSentList
         Me.Label4.TabIndex = 59
         Me.Label4.Text = "SMS"
         '
-        'chkDeleted
+        'chkSMS
         '
-        Me.chkDeleted.Checked = True
-        Me.chkDeleted.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.chkDeleted.CheckedState.BorderRadius = 6
-        Me.chkDeleted.CheckedState.BorderThickness = 0
-        Me.chkDeleted.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.chkDeleted.Location = New System.Drawing.Point(62, 58)
-        Me.chkDeleted.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
-        Me.chkDeleted.Name = "chkDeleted"
-        Me.chkDeleted.Size = New System.Drawing.Size(22, 23)
-        Me.chkDeleted.TabIndex = 58
-        Me.chkDeleted.Tag = "2"
-        Me.chkDeleted.Text = "test"
-        Me.chkDeleted.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
-        Me.chkDeleted.UncheckedState.BorderRadius = 6
-        Me.chkDeleted.UncheckedState.BorderThickness = 0
-        Me.chkDeleted.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkSMS.Checked = True
+        Me.chkSMS.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkSMS.CheckedState.BorderRadius = 6
+        Me.chkSMS.CheckedState.BorderThickness = 0
+        Me.chkSMS.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkSMS.Location = New System.Drawing.Point(62, 58)
+        Me.chkSMS.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
+        Me.chkSMS.Name = "chkSMS"
+        Me.chkSMS.Size = New System.Drawing.Size(22, 23)
+        Me.chkSMS.TabIndex = 58
+        Me.chkSMS.Tag = "2"
+        Me.chkSMS.Text = "test"
+        Me.chkSMS.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkSMS.UncheckedState.BorderRadius = 6
+        Me.chkSMS.UncheckedState.BorderThickness = 0
+        Me.chkSMS.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
         '
         'Label3
         '
@@ -170,24 +170,24 @@ Partial Class MainMessagesSentList
         Me.Label3.TabIndex = 57
         Me.Label3.Text = "Email"
         '
-        'chkNew
+        'chkEmail
         '
-        Me.chkNew.Checked = True
-        Me.chkNew.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.chkNew.CheckedState.BorderRadius = 6
-        Me.chkNew.CheckedState.BorderThickness = 0
-        Me.chkNew.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.chkNew.Location = New System.Drawing.Point(62, 26)
-        Me.chkNew.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
-        Me.chkNew.Name = "chkNew"
-        Me.chkNew.Size = New System.Drawing.Size(22, 23)
-        Me.chkNew.TabIndex = 56
-        Me.chkNew.Tag = "1"
-        Me.chkNew.Text = "test"
-        Me.chkNew.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
-        Me.chkNew.UncheckedState.BorderRadius = 6
-        Me.chkNew.UncheckedState.BorderThickness = 0
-        Me.chkNew.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkEmail.Checked = True
+        Me.chkEmail.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkEmail.CheckedState.BorderRadius = 6
+        Me.chkEmail.CheckedState.BorderThickness = 0
+        Me.chkEmail.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkEmail.Location = New System.Drawing.Point(62, 26)
+        Me.chkEmail.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
+        Me.chkEmail.Name = "chkEmail"
+        Me.chkEmail.Size = New System.Drawing.Size(22, 23)
+        Me.chkEmail.TabIndex = 56
+        Me.chkEmail.Tag = "1"
+        Me.chkEmail.Text = "test"
+        Me.chkEmail.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkEmail.UncheckedState.BorderRadius = 6
+        Me.chkEmail.UncheckedState.BorderThickness = 0
+        Me.chkEmail.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
         '
         'WebView21
         '
@@ -304,9 +304,9 @@ Partial Class MainMessagesSentList
         Me.Controls.Add(Me.btnWebBrowserClose)
         Me.Controls.Add(Me.Guna2Button3)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.chkDeleted)
+        Me.Controls.Add(Me.chkSMS)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.chkNew)
+        Me.Controls.Add(Me.chkEmail)
         Me.Controls.Add(Me.dgvListaPowiadomienia)
         Me.Controls.Add(Me.WebView21)
         Me.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
@@ -322,9 +322,9 @@ Partial Class MainMessagesSentList
     Friend WithEvents dgvListaPowiadomienia As Guna.UI2.WinForms.Guna2DataGridView
     Friend WithEvents Guna2Button3 As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Label4 As Label
-    Friend WithEvents chkDeleted As Guna.UI2.WinForms.Guna2CustomCheckBox
+    Friend WithEvents chkSMS As Guna.UI2.WinForms.Guna2CustomCheckBox
     Friend WithEvents Label3 As Label
-    Friend WithEvents chkNew As Guna.UI2.WinForms.Guna2CustomCheckBox
+    Friend WithEvents chkEmail As Guna.UI2.WinForms.Guna2CustomCheckBox
     Friend WithEvents WebView21 As Microsoft.Web.WebView2.WinForms.WebView2
     Friend WithEvents btnWebBrowserClose As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Label11 As Label

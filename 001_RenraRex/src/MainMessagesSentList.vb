@@ -47,14 +47,14 @@ Public Class MainMessagesSentList
 
     End Sub
 
-    Private Sub chkNew_Click(sender As Object, e As EventArgs) Handles chkNew.Click
+    Private Sub chkEmail_Click(sender As Object, e As EventArgs) Handles chkEmail.Click
         '1.0.0.7 - odfiltrowywanie powiadomien
 
         Form1.ShowPowiadomieniaList()
 
     End Sub
 
-    Private Sub chkDeleted_Click(sender As Object, e As EventArgs) Handles chkDeleted.Click
+    Private Sub chkSMS_Click(sender As Object, e As EventArgs) Handles chkSMS.Click
         '1.0.0.7 - odfiltrowywanie powiadomien
 
         Form1.ShowPowiadomieniaList()

@@ -13,14 +13,14 @@ Public Class SMSSettings
             Return
         End If
 
-        Dim select_sql As String = "UPDATE Ustawienia
+        Dim update_sql As String = "UPDATE Ustawienia
                     SET ust_wartosc = (case when ust_typ = 301 then ?
                          when ust_typ = 302 then ?
                          when ust_typ = 303 then ?
                     end)
                     where ust_typ in (301, 302, 303)"
         Dim command As OleDbCommand
-        command = New OleDbCommand(select_sql, Form1.conn)
+        command = New OleDbCommand(update_sql, Form1.conn)
         ' OleDb binds parameters by position, not name, so these three must stay in the order of
         ' the ? marks: 301 token, 302 sender, 303 template.
         command.Parameters.AddWithValue("@token", txtToken.Text)

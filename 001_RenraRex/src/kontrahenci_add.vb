@@ -20,7 +20,7 @@ Public Class kontrahenci_add
             End If
 
             'setting - zapisz do bazy ksef
-            Dim strKSEF As String = "insert into firmy (frm_akronim, frm_nip, frm_mail_glowny,
+            Dim sqlStmt As String = "insert into firmy (frm_akronim, frm_nip, frm_mail_glowny,
             frm_tel_glowny, frm_KSEF_system, frm_KSEF_token, frm_id_platnik_w_bazie,
             frm_typ_erp, frm_baza_erp_nazwa, frm_bazaplatnik_id, 
             frm_id_erp_bazy_konf, frm_status, frm_datautworz)
@@ -39,17 +39,17 @@ Public Class kontrahenci_add
             0, getdate() )"
             ' OleDb binds each ? by position, not name, so these parameters must stay in the same
             ' order as the first nine insert columns.
-            Dim strKSEFCommand As New OleDb.OleDbCommand(strKSEF, Form1.conn)
-            strKSEFCommand.Parameters.AddWithValue("@nazwa", txtNazwa.Text)
-            strKSEFCommand.Parameters.AddWithValue("@nip", txtNIP.Text)
-            strKSEFCommand.Parameters.AddWithValue("@email", txtEmail.Text)
-            strKSEFCommand.Parameters.AddWithValue("@telefon", txtTelefon.Text)
-            strKSEFCommand.Parameters.AddWithValue("@system", txtSystem.Text)
-            strKSEFCommand.Parameters.AddWithValue("@token", txtToken.Text)
-            strKSEFCommand.Parameters.AddWithValue("@idbazy", CStr(idbazy))
-            strKSEFCommand.Parameters.AddWithValue("@typerp", txtTypBazyERP.Text)
-            strKSEFCommand.Parameters.AddWithValue("@bazaerp", txtBazaERPNazwa.Text)
-            Dim dbStrKSEF As Integer = strKSEFCommand.ExecuteNonQuery()
+            Dim command As New OleDb.OleDbCommand(sqlStmt, Form1.conn)
+            command.Parameters.AddWithValue("@nazwa", txtNazwa.Text)
+            command.Parameters.AddWithValue("@nip", txtNIP.Text)
+            command.Parameters.AddWithValue("@email", txtEmail.Text)
+            command.Parameters.AddWithValue("@telefon", txtTelefon.Text)
+            command.Parameters.AddWithValue("@system", txtSystem.Text)
+            command.Parameters.AddWithValue("@token", txtToken.Text)
+            command.Parameters.AddWithValue("@idbazy", CStr(idbazy))
+            command.Parameters.AddWithValue("@typerp", txtTypBazyERP.Text)
+            command.Parameters.AddWithValue("@bazaerp", txtBazaERPNazwa.Text)
+            command.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox("Wystąpił błąd. Sprawdź czy poprawnie wypełniłeś wszystkie pola")
         End Try

@@ -285,12 +285,12 @@ Partial Public Class ProgramTests
                        ('T9-Historia', 'SMS - Deklaracja ZUS', 'sms ZUS', 2), ('T9-Inna', 'Deklaracja ZUS za okres 10/2026', 'inna', 1)")
                    Dim h = f.MainMessagesSentList1
                    h.txtKontrahent.Text = "T9-Hist"
-                   h.chkNew.Checked = True
-                   h.chkDeleted.Checked = False
+                   h.chkEmail.Checked = True
+                   h.chkSMS.Checked = False
                    f.btnHistoria.PerformClick()
                    Dim shown = Function() h.dgvListaPowiadomienia.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(10).Value.ToString()).ToArray()
                    Assert.Equal({"<p>mail VAT</p>", "<p>mail ZUS</p>"}, shown())
-                   h.chkDeleted.Checked = True
+                   h.chkSMS.Checked = True
                    h.txtTytul.Text = "ZUS"
                    h.Guna2Button3.PerformClick()
                    Assert.Equal({"sms ZUS", "<p>mail ZUS</p>"}, shown())

@@ -80,8 +80,7 @@ Public Class SMTPServer
 
             ' The body is read from podatki.txt in the working directory; if that file is missing,
             ' the send counts as failed.
-            Dim str_temp As String = System.IO.File.ReadAllText("podatki.txt")
-            mail.Body = str_temp
+            mail.Body = System.IO.File.ReadAllText("podatki.txt")
             SmtpClient.Send(mail)
             MsgBox("Wysłałem testowego maila. Sprawdź swoją skrzynkę pocztową.")
             Return True

@@ -13,7 +13,7 @@ Public Class RAKS
         Me.Visible = False
     End Sub
 
-    Private Sub btnDeleteBuchalter_Click(sender As Object, e As EventArgs) Handles btnDeleteRAKS.Click
+    Private Sub btnDeleteRAKS_Click(sender As Object, e As EventArgs) Handles btnDeleteRAKS.Click
         ' No selected row means no id to remove.
         If dgvListaBazRAKS.CurrentRow Is Nothing Then Exit Sub
         ' Nothing is removed: the server gets status -100, and its linked companies are marked
@@ -28,13 +28,13 @@ Public Class RAKS
                     frm_baza_erp_nazwa = null
                     where frm_id_erp_bazy_konf = ?"
 
-        Dim sql_select As New System.Data.OleDb.OleDbCommand(delete_query, Form1.conn)
+        Dim delete_command As New System.Data.OleDb.OleDbCommand(delete_query, Form1.conn)
         ' OleDb binds ? markers by position, not name, so these must keep the placeholder order.
         ' Both take the selected row's first-column id.
-        sql_select.Parameters.AddWithValue("@sqls_id", dgvListaBazRAKS.CurrentRow.Cells(0).Value)
-        sql_select.Parameters.AddWithValue("@frm_id_erp_bazy_konf", dgvListaBazRAKS.CurrentRow.Cells(0).Value)
+        delete_command.Parameters.AddWithValue("@sqls_id", dgvListaBazRAKS.CurrentRow.Cells(0).Value)
+        delete_command.Parameters.AddWithValue("@frm_id_erp_bazy_konf", dgvListaBazRAKS.CurrentRow.Cells(0).Value)
         ' ExecuteNonQuery needs Form1.conn already open.
-        sql_select.ExecuteNonQuery()
+        delete_command.ExecuteNonQuery()
 
         Form1.show_RAKS_database()
     End Sub

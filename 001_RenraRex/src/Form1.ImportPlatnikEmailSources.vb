@@ -78,12 +78,16 @@ Partial Public Class Form1
                     Do While dataReaderP.Read()
                         Dim sqlCheckDeklaracje As String
                         sqlCheckDeklaracje = "select dek_id_deklaracja, dek_typ, dek_kwota1 from Deklaracje
-                                where dek_id_deklaracja = ?"
+                                where dek_erpid = 0
+                                and dek_id_deklaracja = ?
+                                and dek_frmid = ?"
 
                         Dim commandCheckDeklaracje = New OleDbCommand(sqlCheckDeklaracje, conn)
-                        ' ID_DOKUMENT is the duplicate key. A declaration already in Deklaracje is
-                        ' skipped, so repeated runs insert nothing twice.
+                        ' ID_DOKUMENT with dek_erpid 0 and the firm is the duplicate key, so ids of
+                        ' other sources and other firms' databases do not clash. A declaration
+                        ' already in Deklaracje is skipped, so repeated runs insert nothing twice.
                         commandCheckDeklaracje.Parameters.AddWithValue("?", dataReaderP(1))
+                        commandCheckDeklaracje.Parameters.AddWithValue("?", dataReader(5))
                         Dim dataReaderCheckDeklaracje As OleDbDataReader = commandCheckDeklaracje.ExecuteReader()
                         If Not dataReaderCheckDeklaracje.HasRows Then
                             ' Progress code 666 ends the whole run once the firms in use exceed

@@ -72,6 +72,8 @@ Partial Public Class ProgramTests
     Public Sub ImportPlatnik_InsertsDraOfLastMonthOnce()
         WithT9(Sub(f)
                    MainSql("delete from Deklaracje where dek_id_deklaracja in (9100001, 9100002)")
+                   ' Another firm's DRA from its own Płatnik database has the same id.
+                   MainSql("insert into Deklaracje (dek_typ, dek_id_deklaracja, dek_stan, dek_frmid, dek_erpid) values ('DRA', 9100001, 0, ?, 0)", T9Firm("T9-Inna", Nothing, Nothing, Nothing))
                    Dim firm = T9Platnik()
                    f.get_new_deklaracje_Platnik()
                    f.get_new_deklaracje_Platnik()

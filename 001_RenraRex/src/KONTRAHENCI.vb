@@ -160,6 +160,7 @@ Public Class KONTRAHENCI
 
             Kontrahenci_edit1.lblIDBazaPlatnik.Text = dgvListaFirm.CurrentRow.Cells(14).Value.ToString
             Kontrahenci_edit1.txtTypBazyPlatnik.Text = dgvListaFirm.CurrentRow.Cells(15).Value.ToString
+            Kontrahenci_edit1.lblBazaPlatnik.Text = dgvListaFirm.CurrentRow.Cells(17).Value.ToString
 
             Dim SqlExp As String = "select pl_nazwa from BazyPlatnik
             where pl_status <> -100
@@ -187,6 +188,8 @@ Public Class KONTRAHENCI
             FillComboboxPLATNIK()
 
             Kontrahenci_edit1.lblIDBazaERP.Text = dgvListaFirm.CurrentRow.Cells(18).Value.ToString
+            ' The list allows only its own items, so an empty type would keep the last firm's choice.
+            Kontrahenci_edit1.txtTypBazyERP.SelectedIndex = -1
             Kontrahenci_edit1.txtTypBazyERP.Text = dgvListaFirm.CurrentRow.Cells(7).Value.ToString
 
             ' For the "RĘCZNY" ERP type the server list is not queried and all ERP fields show

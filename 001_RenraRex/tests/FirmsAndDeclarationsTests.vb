@@ -146,6 +146,16 @@ Partial Public Class ProgramTests
                         Assert.Equal(0, ClickClosingMessages(f.Kontrahenci1.btnEditKontrahent))
                         Assert.True(ed.Visible)
                         Assert.Equal(2, ed.txtBazaPlatnik.Items.Count)
+
+                        ' The firm opened next, with a payer id but no Płatnik database and no ERP type, is saved with its own.
+                        MainSql("insert into Firmy (frm_akronim, frm_nip, frm_status, frm_typ_erp, frm_id_platnik_w_bazie) values ('T7-Kappa', '7770000005', 1, '', 7)")
+                        f.Kontrahenci1.txtKontrahent.Text = "T7-Kappa"
+                        Assert.Equal(0, ClosingMessages(AddressOf f.ShowFirmList))
+                        f.Kontrahenci1.dgvListaFirm.CurrentCell = FirmRows(f)(0).Cells(4)
+                        Assert.Equal(0, ClickClosingMessages(f.Kontrahenci1.btnEditKontrahent))
+                        ed.txtTelefon.Text = "500700800"
+                        Assert.Equal(0, ClickClosingMessages(ed.btnZapisz))
+                        Assert.Equal("500700800|7|", MainSql("select frm_tel_glowny + '|' + convert(varchar, frm_id_platnik_w_bazie) + '|' + frm_typ_erp from Firmy where frm_akronim = 'T7-Kappa'"))
                         MainSql("delete from BazyPlatnik where pl_nazwa = 'T7-Płatnik'")
                         MainSql("delete from SQLServers where sqls_nazwa = 'T7-Serwer'")
                     End Sub)
